@@ -1,0 +1,4 @@
+Partial Class listartdev
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class
