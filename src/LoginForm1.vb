@@ -31,6 +31,7 @@ Public Class LoginForm1
             listartdev.ste.Text = ste.Text
             listartdev.clif.Text = ste.Text
             listartdev.nclif.Text = nste.Text
+            loginste = ste.Text
             listartdev.Show()
             listartdev.Focus()
             Return
@@ -129,6 +130,10 @@ Public Class LoginForm1
         Dim dt, dtb As New DataTable
         Dim pswds, pswd2 As String
 
+    End Sub
+
+    Private Sub Cancel_Click(sender As Object, e As EventArgs) Handles Cancel.Click
+        Me.Close()
     End Sub
 
     Private Sub PasswordLabel_Click(sender As Object, e As EventArgs) Handles PasswordLabel.Click

@@ -26,9 +26,7 @@ Public Class frmcns
         Try
             initgrid()
 
-            base1 = "Data Source=203.0.113.10,1433;" _
-                & "Network Library=DBMSSOCN; " _
-                & "Initial Catalog=gestcomar;User ID=<user>;Password=<password>"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
             Dim cnnse As SqlConnection
             cnnse = New SqlConnection(base1)
             cnnse.Open()

@@ -86,11 +86,9 @@ Public Class frmcnsdev
         Try
             Dim dcat As New DataTable
 
-            Dim connetionStr As String = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; " & _
-            "Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+            Dim connetionStr As String = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
-            Dim connetionStr2 As String = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; " & _
-               "Initial Catalog=gestcomtrvar;User ID=sa;Password=<password>"
+            Dim connetionStr2 As String = ConfigurationManager.ConnectionStrings("gestcomtrvar").ConnectionString
 
             Dim connection As SqlClient.SqlConnection
             Dim command As SqlClient.SqlCommand

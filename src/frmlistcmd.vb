@@ -40,7 +40,7 @@ Public Class frmlistcmd
     Private Sub frmlistcmd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.WindowState = FormWindowState.Maximized
 
-        base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<db-password>"
+        base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
         GroupBox1.Visible = False
 
         initgrid()
@@ -613,7 +613,7 @@ Public Class frmlistcmd
             tttc.Text = Format(thtva.Text + remglob, "0.000")
 
 
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<db-password>"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
             GroupBox1.Visible = False
             initgrid()

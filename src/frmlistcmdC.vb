@@ -49,7 +49,7 @@ Public Class frmlistcmdC
         ' The wait form stays up while the query runs and is closed only after every row has been
         ' read.
         DevExpress.XtraSplashScreen.SplashScreenManager.ShowForm(Me, GetType(WindowsApplication1.WaitForm1), True, True, False)
-        base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=YOUR_DB_PASSWORD"
+        base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
         initgrid()
         dtfournisseur.Rows.Clear()
         Dim cn As New SqlClient.SqlConnection(base1)
@@ -152,7 +152,7 @@ Public Class frmlistcmdC
 
     Private Sub opt2_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles opt2.CheckedChanged
         Try
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=YOUR_DB_PASSWORD"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
             initgrid()
             dtfournisseur.Rows.Clear()
             Dim cn As New SqlClient.SqlConnection(base1)
@@ -198,7 +198,7 @@ Public Class frmlistcmdC
 
     Private Sub opt1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles opt1.CheckedChanged
         Try
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=YOUR_DB_PASSWORD"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
             initgrid()
             dtfournisseur.Rows.Clear()
             Dim cn As New SqlClient.SqlConnection(base1)
@@ -243,7 +243,7 @@ Public Class frmlistcmdC
 
     Private Sub RadioButton3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButton3.CheckedChanged
         Try
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=YOUR_DB_PASSWORD"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
             initgrid()
             dtfournisseur.Rows.Clear()
             Dim cn As New SqlClient.SqlConnection(base1)

@@ -37,7 +37,7 @@ Public Class frmlistcmdcc
     ''' </summary>
     Private Sub frmlistcmdcc_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         WindowState = FormWindowState.Maximized
-        base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=YOUR_PASSWORD"
+        base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
         GroupBox1.Visible = False
 
         initgrid()
@@ -483,7 +483,7 @@ Public Class frmlistcmdcc
     ''' </summary>
     Public Sub aff1()
         Try
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=YOUR_PASSWORD"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
             GroupBox1.Visible = False
             ' This rebuilds and rebinds the table, so rows from the previous client or state are
             ' dropped.

@@ -46,7 +46,7 @@ Partial Public Class listartdev
         Try
 
             Dim coni As String
-            coni = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+            coni = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
 
             Dim Conn As New SqlConnection(coni)
@@ -175,7 +175,7 @@ Partial Public Class listartdev
         Try
 
             Dim coni As String
-            coni = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+            coni = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
 
             Dim Conn As New SqlConnection(coni)
@@ -421,7 +421,7 @@ Partial Public Class listartdev
         ' Rebuilding the equivalents table clears the last article's equivalents before the new
         ' ones are read.
         init0()
-        base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+        base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
         Dim art As String
 
         Dim Conn As SqlConnection = New SqlConnection(base1)
@@ -473,7 +473,7 @@ Partial Public Class listartdev
         Loop
         ' Pictures come from a second catalogue, gestcomimag, while the check box in the main grid
         ' looks at artimag in gestcomar.
-        basei = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomimag;User ID=sa;Password=<password>"
+        basei = ConfigurationManager.ConnectionStrings("gestcomimag").ConnectionString
 
 
         dr.Close()
@@ -517,7 +517,7 @@ Partial Public Class listartdev
 
 
         init0()
-        base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+        base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
         Dim art As String
 
         Dim Conn As SqlConnection = New SqlConnection(base1)
@@ -564,7 +564,7 @@ Partial Public Class listartdev
             drow(3) = dr.GetValue(3)
             Dtfournisseur1.Rows.Add(drow)
         Loop
-        basei = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomimag;User ID=sa;Password=<password>"
+        basei = ConfigurationManager.ConnectionStrings("gestcomimag").ConnectionString
 
 
         dr.Close()

@@ -86,7 +86,7 @@ Partial Public Class listartdev
             SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
 
 
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
             Dim con As New SqlConnection(base1)
             con.Open()
 

@@ -56,7 +56,7 @@ Partial Public Class listartdev
             ' form is still open.
             DevExpress.XtraSplashScreen.SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
 
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
             Dim cn As New SqlConnection(base1)
             cn.Open()
             Dim result As New DataTable
@@ -277,7 +277,7 @@ Partial Public Class listartdev
                     refo.Focus()
                     Exit Sub
                 End If
-                base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+                base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
                 Dim cn As New SqlConnection(base1)
                 cn.Open()
                 initgrid()
@@ -368,7 +368,7 @@ Partial Public Class listartdev
                     ref.Focus()
                     Exit Sub
                 End If
-                base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+                base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
                 Dim cn As New SqlConnection(base1)
                 cn.Open()
                 initgrid()

@@ -95,7 +95,7 @@ Partial Public Class listartdev
         On Error Resume Next
         If artdf.Text = "" Then Exit Sub
 
-        base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomimag;User ID=sa;Password=YOUR_PASSWORD"
+        base1 = ConfigurationManager.ConnectionStrings("gestcomimag").ConnectionString
 
         Dim a As Bitmap
         Dim StrImage = New IO.MemoryStream

@@ -207,7 +207,7 @@ Partial Public Class listartdev
 
             SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
 
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
             Dim cnbase As New SqlClient.SqlConnection(base1)
             cnbase.Open()

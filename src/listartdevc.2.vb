@@ -29,7 +29,7 @@ Partial Public Class listartdevc
             Dim command As SqlClient.SqlCommand
             Dim dat As SqlClient.SqlDataReader
 
-            connetionString = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=YOUR_PASSWORD"
+            connetionString = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
             connection = New SqlClient.SqlConnection(connetionString)
             connection.Open()
             initgrid0()

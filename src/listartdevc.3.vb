@@ -150,7 +150,7 @@ Partial Public Class listartdevc
             Me.PictureBox1.Image = Nothing
             init0()
 
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
             Dim sds As New SqlConnection(base1)
             If sds.State = ConnectionState.Closed Then
@@ -191,7 +191,7 @@ Partial Public Class listartdevc
                 drows(3) = dread.GetValue(3)
                 dtfournisseur1.Rows.Add(drows)
             End While
-            basei = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomimag;User ID=sa;Password=<password>"
+            basei = ConfigurationManager.ConnectionStrings("gestcomimag").ConnectionString
 
             dread.Close()
             sc.Dispose()
@@ -237,7 +237,7 @@ Partial Public Class listartdevc
         ' This replaces dtfournisseur1 with a new empty table and rebinds gcgrid, so every key
         ' press starts from an empty equivalents list.
         init0()
-        base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+        base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
         Dim sds As New SqlConnection(base1)
         If sds.State = ConnectionState.Closed Then
@@ -285,7 +285,7 @@ Partial Public Class listartdevc
             drows(3) = dread.GetValue(3)
             dtfournisseur1.Rows.Add(drows)
         End While
-        basei = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomimag;User ID=sa;Password=<password>"
+        basei = ConfigurationManager.ConnectionStrings("gestcomimag").ConnectionString
 
         dread.Close()
         sc.Dispose()

@@ -113,7 +113,7 @@ Partial Public Class listartdevc
 
             SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
 
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=<password>"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
             Cnh = New SqlClient.SqlConnection(base1)
             Cnh.Open()
 

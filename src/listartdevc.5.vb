@@ -91,7 +91,7 @@ Partial Public Class listartdevc
 
             DevExpress.XtraSplashScreen.SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
 
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=YOUR_PASSWORD"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
 
             cnx = New SqlClient.SqlConnection(base1)
@@ -321,7 +321,7 @@ Partial Public Class listartdevc
 
             Dim cnx As SqlClient.SqlConnection
 
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=YOUR_PASSWORD"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
             cnx = New SqlClient.SqlConnection(base1)
             cnx.Open()
@@ -425,7 +425,7 @@ Partial Public Class listartdevc
 
             Dim cnx As SqlClient.SqlConnection
 
-            base1 = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomar;User ID=sa;Password=YOUR_PASSWORD"
+            base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
             cnx = New SqlClient.SqlConnection(base1)
             cnx.Open()
@@ -586,7 +586,7 @@ Partial Public Class listartdevc
         Else
             ' Pictures are read from the gestcomimag catalog, not gestcomar, and from the pic
             ' column rather than the img column the grid checks.
-            basei = "Data Source=203.0.113.10,1433;Network Library=DBMSSOCN; Initial Catalog=gestcomimag;User ID=sa;Password=YOUR_PASSWORD"
+            basei = ConfigurationManager.ConnectionStrings("gestcomimag").ConnectionString
 
             Dim ImgBin As Bitmap
             Dim MS As New MemoryStream

@@ -52,10 +52,10 @@ Partial Public Class listartdevc
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         xf.Text = ""
-        FRMCMDF.clif.Text = clif.Text
-        FRMCMDF.nclif.Text = nclif.Text
-        FRMCMDF.Show()
-        FRMCMDF.Focus()
+        frmlistcmdC.clif.Text = clif.Text
+        frmlistcmdC.nclif.Text = nclif.Text
+        frmlistcmdC.Show()
+        frmlistcmdC.Focus()
     End Sub
 
     Private Sub gvgrid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles gvgrid.DoubleClick

@@ -1,0 +1,3 @@
+Public Class frmWait
+    Inherits WaitForm1
+End Class
