@@ -10,6 +10,7 @@ SQL=$!
 MAIL=$!
 trap 'kill $SQL $MAIL 2>/dev/null' EXIT
 until grep -q listening sqlserver.log; do sleep 0.2; done
+mkdir -p "$HOME/Desktop"  # the confirmed-orders exports (cmde.pdf, cmde.xlsx) go there
 export LANG=fr_FR.UTF-8 MONO_IOMAP=all
 X=""; [ -n "${DISPLAY:-}" ] || X="xvfb-run -a"
 $X mono src/bin/Debug/net48/WindowsApplication1.exe

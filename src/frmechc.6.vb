@@ -14,10 +14,6 @@ Partial Public Class frmechc
                 dtf.Focus()
                 Exit Sub
             End If
-            If (typp.Text <> "") Then
-                aff33()
-                Exit Sub
-            End If
             SplashScreenManager.ShowForm(Me, GetType(WaitForm1), True, True, False)
             Dim ob As New frmPrint
             Dim rep As New rap_echc
@@ -25,7 +21,7 @@ Partial Public Class frmechc
             rep.ste.Text = loginste
             rep.dtd.Text = dtd.Text
             rep.dtf.Text = dtf.Text
-            rep.nutl.Text = nutl
+            rep.nutl.Text = nclid.Text
             If (cn_db3.State = ConnectionState.Closed) Then cn_db3.Open()
             Dim typV As String = Replace(typp.Text, "'", "''")
             Dim clidV As String = Replace(clid.Text, "'", "''")

@@ -22,7 +22,7 @@ Partial Public Class frmechc
             report.dtd.Text = dtd.Text
             report.dtf.Text = dtf.Text
 
-            report.nutl.Text = nutl
+            report.nutl.Text = nclid.Text
 
 
             If cn_db3.State = ConnectionState.Closed Then cn_db3.Open()
@@ -183,6 +183,10 @@ Partial Public Class frmechc
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try
+    End Sub
+
+    Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
+        Me.Close()
     End Sub
 
     Private Sub option1_CheckedChanged(sender As Object, e As EventArgs) Handles option1.CheckedChanged

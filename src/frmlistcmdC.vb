@@ -130,8 +130,11 @@ Public Class frmlistcmdC
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         Try
             DevExpress.XtraSplashScreen.SplashScreenManager.ShowForm(Me, GetType(WindowsApplication1.WaitForm1), True, True, False)
-
+            Dim link As New PrintableComponentLink With {.Component = gcFournisseur}
+            AddHandler link.CreateMarginalHeaderArea, AddressOf Link_CreateMarginalHeaderArea
+            link.CreateDocument()
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm()
+            link.ShowPreview()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Message")
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm()

@@ -65,19 +65,19 @@ Public Class frmlistcmdcc
         tblcmclipp = selectFunc("cmdeclipp", "select * from cmdeclipp where clif='" & Replace(clif.Text, "'", "''") & "' and numfact=0 and utlc='" & utl & "'", Cn_DB)
         For j = 0 To tblcmclipp.Rows.Count - 1
 
-            prf = 0
-            [rem] = 0
             dtblcmclip = selectFunc("dcmdeclipp", "select * from dcmdeclipp where numdf=" & tblcmclipp.Rows(j)("numf") & "", Cn_DB)
 
             For k = 0 To dtblcmclip.Rows.Count - 1
+                prf = 0
+                [rem] = 0
                 If Not dtblcmclip.Rows(k)("qtedf") Is DBNull.Value Then
                     tqte.Text = CDbl(tqte.Text) + CDbl(dtblcmclip.Rows(k)("qtedf"))
                 End If
 
-                If CBool(dtblcmclip.Rows(0)("prxhtvdf")) = True Then
+                If CBool(dtblcmclip.Rows(k)("prxhtvdf")) = True Then
                     prf = dtblcmclip.Rows(k)("prxhtvdf")
                 End If
-                If CBool(dtblcmclip.Rows(0)("remdf")) = True Then
+                If CBool(dtblcmclip.Rows(k)("remdf")) = True Then
                     [rem] = dtblcmclip.Rows(k)("remdf")
                 End If
                 ' For example, price 10.000 with 5 % off gives 9.500, and 3 units give 28.500
@@ -243,12 +243,12 @@ Public Class frmlistcmdcc
                 If Not tblcmdeclipp.Rows(i)("achi") Is DBNull.Value Then
                     achif = tblcmdeclipp.Rows(i)("achi")
                 End If
-                UpdateFunc("htvaf=0,tvaf=0,timf=0,ttcf=0,remise=0,remexp=0,remexpm=0", "cmdeclip", "ser='" & flg & "' and numf=" & numfactf & "", Cn_DB)
+                UpdateFunc("htvaf=0,tvaf=0,timf=0,ttcf=0,remise=0,remexp=0,remexpm=0", "cmdecli", "ser='" & flg & "' and numf=" & numfactf & "", Cn_DB)
                 If Not tblcmdeclip.Rows(0)("tvacli") Is DBNull.Value Then
-                    UpdateFunc("codtvaf='" & Replace(Convert.ToString(tblcmdeclip.Rows(0)("tvacli")), "'", "''") & "'", "cmdeclip", "ser='" & flg & "' and numf=" & numfactf & "", Cn_DB)
+                    UpdateFunc("codtvaf='" & Replace(Convert.ToString(tblcmdeclip.Rows(0)("tvacli")), "'", "''") & "'", "cmdecli", "ser='" & flg & "' and numf=" & numfactf & "", Cn_DB)
                 End If
                 If Not tblcmdeclip.Rows(0)("adrcli") Is DBNull.Value Then
-                    UpdateFunc("adrclif='" & Replace(tblcmdeclip.Rows(0)("adrcli"), "'", "''") & "'", "cmdeclip", "ser='" & flg & "' and numf=" & numfactf & "", Cn_DB)
+                    UpdateFunc("adrclif='" & Replace(tblcmdeclip.Rows(0)("adrcli"), "'", "''") & "'", "cmdecli", "ser='" & flg & "' and numf=" & numfactf & "", Cn_DB)
                 End If
             End If
 
@@ -344,7 +344,7 @@ Public Class frmlistcmdcc
 
             Dim sbj As String = "Total TTC: " & Format(tttccf, "0.000")
 
-            ' The subject carries the TTC total to three decimals.
+            ' The body carries the TTC total to three decimals.
             sendMail1("confirmation.cmde.B2B ", sbj, nclif.Text)
             MsgBox("Commande Ajouté Avec succé")
 
@@ -434,19 +434,19 @@ Public Class frmlistcmdcc
             ' This uses the same totals computation as the form load.
             For j = 0 To tbldcmdef.Rows.Count - 1
 
-                tqta = 0
-                thtva1 = 0
                 tbldcmdcc = selectFunc("dcmdeclipp", "select * from dcmdeclipp where numdf=" & tbldcmdef.Rows(j)("numf") & "", Cn_DB)
 
                 For k = 0 To tbldcmdcc.Rows.Count - 1
+                    tqta = 0
+                    thtva1 = 0
                     If Not tbldcmdcc.Rows(k)("qtedf") Is DBNull.Value Then
                         tqte.Text = CDbl(tqte.Text) + CDbl(tbldcmdcc.Rows(k)("qtedf"))
                     End If
 
-                    If CBool(tbldcmdcc.Rows(0)("prxhtvdf")) = True Then
+                    If CBool(tbldcmdcc.Rows(k)("prxhtvdf")) = True Then
                         tqta = tbldcmdcc.Rows(k)("prxhtvdf")
                     End If
-                    If CBool(tbldcmdcc.Rows(0)("remdf")) = True Then
+                    If CBool(tbldcmdcc.Rows(k)("remdf")) = True Then
                         thtva1 = tbldcmdcc.Rows(k)("remdf")
                     End If
                     tqta = tqta - tqta * thtva1 / 100
@@ -476,7 +476,7 @@ Public Class frmlistcmdcc
 
         UpdateFunc("qtedf=" & Replace(CStr(Val(Replace(qtedf.Text, ",", "."))), ",", ".") & "", "dcmdeclipp", "artdf='" & Replace(artdf.Text, "'", "''") & "' and clidf='" & Replace(clif.Text, "'", "''") & "' and numdf=" & Replace(CStr(Val(numf.Text)), ",", ".") & "", Cn_DB)
         GroupBox1.Visible = False
-        aff1()
+        frmlistcmdcc_Load(sender, e)
     End Sub
     ''' <summary>
     ''' This reloads the grid only; the footer totals keep their last values.

@@ -510,7 +510,7 @@ Partial Public Class listartdev
 
     End Sub
 
-    Private Sub gvFournisseur_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles gvFournisseur.KeyDown
+    Private Sub gvFournisseur_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles gvFournisseur.KeyUp
 
         On Error Resume Next
         PictureBox1.Image = Nothing

@@ -94,8 +94,8 @@ Partial Public Class listartdev
                 While dro.Read
 
                     Dim dr As DataRow = dtfournisseur.NewRow
-                    If Not IsDBNull(dro.GetValue(7)) Then
-                        If dro.GetValue(6).ToString <> "" Then
+                    If Not IsDBNull(dro.GetValue(8)) Then
+                        If dro.GetValue(8).ToString <> "" Then
                             dr.Item(0) = True
                         Else
                             dr.Item(0) = False
@@ -148,8 +148,8 @@ Partial Public Class listartdev
                     While dro.Read
 
                         Dim dr As DataRow = dtfournisseur.NewRow
-                        If Not IsDBNull(dro.GetValue(7)) Then
-                            If dro.GetValue(6).ToString <> "" Then
+                        If Not IsDBNull(dro.GetValue(8)) Then
+                            If dro.GetValue(8).ToString <> "" Then
                                 dr.Item(0) = True
                             Else
                                 dr.Item(0) = False
@@ -197,8 +197,8 @@ Partial Public Class listartdev
                     While dro.Read
 
                         Dim dr As DataRow = dtfournisseur.NewRow
-                        If Not IsDBNull(dro.GetValue(7)) Then
-                            If dro.GetValue(6).ToString <> "" Then
+                        If Not IsDBNull(dro.GetValue(8)) Then
+                            If dro.GetValue(8).ToString <> "" Then
                                 dr.Item(0) = True
                             Else
                                 dr.Item(0) = False

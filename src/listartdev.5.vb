@@ -51,6 +51,7 @@ Partial Public Class listartdev
                 utlc = "60"
                 ' Only unbilled orders (numfact = 0) of the client in clif with utlc "60" count.
                 ' If several match, the first row returned is used.
+                qted.Text = 0
                 dt = selectFunc("dcmdeclipp", "select dcmdeclipp.artdf,dcmdeclipp.datdf,dcmdeclipp.qtedf from dcmdeclipp inner join cmdeclipp on (dcmdeclipp.numdf=cmdeclipp.numf) where  dcmdeclipp.artdf='" & Replace(artdf.Text, "'", "''") & "' and cmdeclipp.clif='" & Replace(clif.Text, "'", "''") & "' and cmdeclipp.numfact=0 and cmdeclipp.utlc='" & utlc & "'", Cn_DB)
                 If dt.Rows.Count <> 0 Then
                     If dt.Rows(0)("qtedf") IsNot DBNull.Value Then
@@ -95,7 +96,7 @@ Partial Public Class listartdev
         On Error Resume Next
         If artdf.Text = "" Then Exit Sub
 
-        base1 = ConfigurationManager.ConnectionStrings("gestcomimag").ConnectionString
+        basei = ConfigurationManager.ConnectionStrings("gestcomimag").ConnectionString
 
         Dim a As Bitmap
         Dim StrImage = New IO.MemoryStream

@@ -272,8 +272,8 @@ Partial Public Class listartdev
                     mlig = 0
                     couT = 0
                     mlig = CDbl(dt.Rows(ei)("qtedf")) * CDbl(dt.Rows(ei)("prxhtvdf"))
-                    mlig = mlig - (mlig * CDbl(dt.Rows(ei)("remdf")) / 100)
                     couT = mlig * CDbl(dt.Rows(ei)("remdf")) / 100
+                    mlig = mlig - (mlig * CDbl(dt.Rows(ei)("remdf")) / 100)
                     mlig = mlig + (mlig * CDbl(dt.Rows(ei)("fdcdf")) / 100)
                     mth = mth + mlig
                     tmp = tmp + couT
@@ -281,7 +281,7 @@ Partial Public Class listartdev
                     tva = tva + couT
                 Next
                 mlig = mth + tmp
-                ttc = mth + tva
+                ttc = mth + tva + Val(selectFunc("identificationentreprise", "select timbre from identificationentreprise", Cn_DB).Rows(0)(0) & "")
                 UpdateFunc("htvaf=" & Replace(mth, ",", ".") & ",remise=" & Replace(tmp, ",", ".") & ",bashtva=" & Replace(mlig, ",", ".") & ",tvaf=" & Replace(tva, ",", ".") & ",ttcf=" & Replace(ttc, ",", ".") & "", "cmdeclipp", "ser='" & RGLf & "' and numf=" & NUMF & "", Cn_DB)
                 GroupBox1.Visible = False
 
@@ -388,8 +388,8 @@ Partial Public Class listartdev
                 mlig = 0
                 couT = 0
                 mlig = CDbl(dt.Rows(ei1)("qtedf")) * CDbl(dt.Rows(ei1)("prxhtvdf"))
-                mlig = mlig - (mlig * CDbl(dt.Rows(ei1)("remdf")) / 100)
                 couT = mlig * CDbl(dt.Rows(ei1)("remdf")) / 100
+                mlig = mlig - (mlig * CDbl(dt.Rows(ei1)("remdf")) / 100)
                 mlig = mlig + (mlig * CDbl(dt.Rows(ei1)("fdcdf")) / 100)
                 mth = mth + mlig
                 tmp = tmp + couT

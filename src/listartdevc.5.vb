@@ -131,9 +131,9 @@ Partial Public Class listartdevc
 
                     row2 = dtfournisseur.NewRow
 
-                    ' Item 0 is True only when qtes is not null and prxs is non-empty.
-                    If Not IsDBNull(dr2.GetValue(7)) Then
-                        If dr2.GetValue(6).ToString <> "" Then
+                    ' Item 0 is True only when img is not null and non-empty.
+                    If Not IsDBNull(dr2.GetValue(8)) Then
+                        If dr2.GetValue(8).ToString <> "" Then
 
 
                             row2.Item(0) = True
@@ -190,8 +190,8 @@ Partial Public Class listartdevc
 
                         row3 = dtfournisseur.NewRow
 
-                        If Not IsDBNull(dr3.GetValue(7)) Then
-                            If dr3.GetValue(6).ToString <> "" Then
+                        If Not IsDBNull(dr3.GetValue(8)) Then
+                            If dr3.GetValue(8).ToString <> "" Then
 
 
                                 row3.Item(0) = True
@@ -240,8 +240,8 @@ Partial Public Class listartdevc
                     z = 0
                     While (dr.Read)
                         row = dtfournisseur.NewRow
-                        If Not IsDBNull(dr.GetValue(7)) Then
-                            If dr.GetValue(6).ToString <> "" Then
+                        If Not IsDBNull(dr.GetValue(8)) Then
+                            If dr.GetValue(8).ToString <> "" Then
 
                                 row.Item(0) = True
                             Else

@@ -455,7 +455,7 @@ Partial Class rap_echc
         Me.totg.StylePriority.UseTextAlignment = False
         XrSummary1.FormatString = "{0:f3}"
         XrSummary1.IgnoreNullValues = True
-        XrSummary1.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary1.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.totg.Summary = XrSummary1
         Me.totg.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleRight
         '

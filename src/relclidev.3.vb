@@ -147,10 +147,6 @@ Partial Public Class relclidev
             Dim dtregltrv As DataTable
             dtregltrv = selectFunc("regltrv", "select * from regltrv where utl='" & cli & "' order by datf,indic", cn_db3)
             For i = 0 To dtregltrv.Rows.Count - 1
-                If ctr = 0 Then
-                    dtd.Text = dtregltrv.Rows(i).Item("datf")
-                End If
-                dtf.Text = dtregltrv.Rows(i).Item("datf")
                 ctr2 = ctr2 + (dtregltrv.Rows(i).Item("ttcf") - dtregltrv.Rows(i).Item("regf"))
                 ctr = ctr + 1
                 UpdateFunc("ctr1=" & ctr & ",sld=" & ctr2 & "", "regltrv", "utl='" & cli & "' and ctr=" & dtregltrv.Rows(i).Item("ctr") & "", cn_db3)

@@ -51,9 +51,8 @@ Partial Public Class relclidev
         gvFournisseur.Columns(6).Width = 110
         gvFournisseur.Columns(7).Width = 110
 
-        ' The format has no {0} placeholder, so the footer shows the label "Totaux = " but not the
-        ' count.
-        gvFournisseur.Columns(1).Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, gvFournisseur.Columns(1).FieldName, "Totaux = ")})
+        ' The footer shows the label "Totaux = " and the count.
+        gvFournisseur.Columns(1).Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, gvFournisseur.Columns(1).FieldName, "Totaux = {0}")})
 
         ' Only Débit (5) and Crébit (6) get three-decimal formatting and a footer sum. Solde is
         ' left without a total.
@@ -160,6 +159,7 @@ Partial Public Class relclidev
             frmPrint.Show()
             SplashScreenManager.CloseForm()
         Catch ex As Exception
+            SplashScreenManager.CloseForm()
             MsgBox(Err.Description)
         End Try
     End Sub

@@ -19,6 +19,7 @@ Partial Public Class relclidev
             End If
 
             flagdf = ""
+            tothtva.Text = 0 : totrem.Text = 0 : totfdc.Text = 0 : remexpm.Text = 0
             dtv = selectFunc("facterm", "select * from facterm where numftrm=" & numf.Text & "", Cn_DB)
             If dtv.Rows.Count <> 0 Then
                 If Not dtv.Rows(0)("datftrm") Is DBNull.Value Then datf.Text = dtv.Rows(0)("datftrm")

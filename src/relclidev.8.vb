@@ -49,6 +49,7 @@ Partial Public Class relclidev
             nethtva.Text = 0
             totfdc.Text = 0
             remexpm.Text = 0
+            timf.Text = 0
 
             Dim rtla As String = ""
 

@@ -57,7 +57,8 @@ CREATE TABLE dbo.cmdecli (ser varchar(10) NOT NULL, numf int NOT NULL, datf date
   uni varchar(10), flgf varchar(10), frmf varchar(3), utlc varchar(10), utlf varchar(10), vend varchar(10), nvend varchar(30),
   magf varchar(10), nmagf varchar(30), devclif varchar(10), remc decimal(18,3), coursf decimal(18,3), reglf decimal(18,3),
   rstf decimal(18,3), numfact int, achi varchar(50), htvaf decimal(18,3), tvaf decimal(18,3), ttcf decimal(18,3),
-  remise decimal(18,3), bashtva decimal(18,3), PRIMARY KEY (ser, numf));
+  remise decimal(18,3), bashtva decimal(18,3), adrclif varchar(200), codtvaf varchar(30), timf decimal(18,3), remexp decimal(18,3),
+  remexpm decimal(18,3), PRIMARY KEY (ser, numf));
 -- Confirmed order lines (utlc 61)
 CREATE TABLE dbo.dcmdecli (ser varchar(10) NOT NULL, numdf int NOT NULL, inddf int NOT NULL, magdf varchar(10), artdf varchar(30),
   libdf varchar(200), clidf varchar(20), datdf datetime, unidf varchar(10), univdf varchar(10), vend varchar(10), flgdf varchar(10),

@@ -51,7 +51,7 @@ Namespace DevExpress.XtraGrid
     End Class
 
     Public Class GridControl : Inherits UserControl : Implements ISupportInitialize
-        Friend ReadOnly Grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
+        Friend ReadOnly Grid As New Dgv With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
             .AutoGenerateColumns = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False, .RowHeadersVisible = False, .BackgroundColor = Color.White}
         Friend ReadOnly Footer As New Panel With {.Dock = DockStyle.Bottom, .Height = 24, .BackColor = Color.Gainsboro}
         Public ReadOnly LevelTree As New GridLevelTree, RepositoryItems As New List(Of RepositoryItem), ViewCollection As New List(Of BaseView)
@@ -61,15 +61,25 @@ Namespace DevExpress.XtraGrid
             Controls.Add(Grid) : Controls.Add(Footer)
             MainView = New GridView
             AddHandler Grid.Click, Sub(s, e) Fire(0, e)
-            AddHandler Grid.DoubleClick, Sub(s, e) Fire(1, e)
+            Grid.DoubleClicked = Sub(e) Fire(1, e)
             AddHandler Grid.KeyDown, Sub(s, e) Fire(2, e)
+            AddHandler Grid.KeyUp, Sub(s, e) Fire(3, e)
             AddHandler Grid.CellFormatting, Sub(s, e) view.FormatCell(e)
             AddHandler Grid.Scroll, Sub() Footer.Invalidate()
             AddHandler Grid.ColumnWidthChanged, Sub() Footer.Invalidate()
             AddHandler Footer.Paint, AddressOf PaintFooter
         End Sub
 
-        ''' <summary>Raises the grid's Click/DoubleClick/KeyDown on the view, then on the control.</summary>
+        ' Raises DoubleClick once the grid's own handling is over, so a handler may close the form.
+        Friend Class Dgv : Inherits DataGridView
+            Friend DoubleClicked As Action(Of EventArgs)
+            Protected Overrides Sub OnDoubleClick(e As EventArgs)
+                MyBase.OnDoubleClick(e)
+                DoubleClicked(e)
+            End Sub
+        End Class
+
+        ''' <summary>Raises the grid's Click/DoubleClick/KeyDown/KeyUp on the view, then on the control.</summary>
         Private Sub Fire(kind As Integer, e As EventArgs)
             view.Raise(kind, e)
             If kind = 0 Then OnClick(e) Else If kind = 1 Then OnDoubleClick(e)
@@ -248,11 +258,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event Click As EventHandler
         Public Event DoubleClick As EventHandler
         Public Event KeyDown As KeyEventHandler
+        Public Event KeyUp As KeyEventHandler
 
         Friend Sub Raise(kind As Integer, e As EventArgs)
             If kind = 0 Then RaiseEvent Click(Me, e)
             If kind = 1 Then RaiseEvent DoubleClick(Me, e)
             If kind = 2 Then RaiseEvent KeyDown(Me, e)
+            If kind = 3 Then RaiseEvent KeyUp(Me, e)
         End Sub
 
         Private ReadOnly Property List As IList
