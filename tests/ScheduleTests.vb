@@ -7,15 +7,18 @@ Public Class ScheduleTests
         StandIn.Start()
     End Sub
 
-    ' Opens the schedule as listartdev's xf2="E" branch does.
+    ' ECHEANCIER CLIENT for C001 through the catalogue's password panel (storing one if none is).
     Private Shared Function Open() As frmechc
-        Dim f = MyProject.Forms.frmechc
-        f.clif.Text = "C001" : f.nclif.Text = "Garage Dupont et Fils"
-        f.clid.Text = "C001" : f.nclid.Text = "Garage Dupont et Fils"
-        f.dtd.Text = #1/1/2026# : f.dtf.Text = #12/31/2026#
-        f.Show()
-        f.aff1()
-        Return f
+        Dim c = MyProject.Forms.listartdev
+        c.ste.Text = "C001" : c.clif.Text = "C001" : c.nclif.Text = "Garage Dupont et Fils" : loginste = "C001"
+        c.Show()
+        c.SimpleButton6.PerformClick()
+        Dim p = selectFunc("client", "select psswdc from client where codecli='C001'", Cn_DB).Rows(0)(0)
+        c.psswdc.Text = If(IsDBNull(p), "s1", p)
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c.psswdc, {New KeyEventArgs(Keys.Enter)})
+        Assert.Empty(StandIn.Messages(Sub() c.SimpleButton7.PerformClick()))
+        c.Close()
+        Return MyProject.Forms.frmechc
     End Function
 
     Private Shared Function Col(f As frmechc, c As Integer) As String()
@@ -55,15 +58,15 @@ Public Class ScheduleTests
         Dim t = Print(f)
         f.Close()
         Assert.Contains("Garage Dupont et Fils", t.Split(vbLf).Single(Function(l) l.Contains("Par")))
-        Assert.Equal("janvier 2026|Total Mois 200,000|février 2026|Total Mois 60,000|avril 2026|Total Mois 150,000|mai 2026|Total Mois 100,000|juin 2026|Total Mois 75,000|juillet 2026|Total Mois 40,000|Total Général 625,000", Totals(t))
+        Assert.Equal("janvier 2026|Total Mois 200.000|février 2026|Total Mois 60.000|avril 2026|Total Mois 150.000|mai 2026|Total Mois 100.000|juin 2026|Total Mois 75.000|juillet 2026|Total Mois 40.000|Total Général 625.000", Totals(t))
     End Sub
 
     ' The options reload the grid; a payment type filters grid (aff11) and print (aff33).
     <Theory>
-    <InlineData("option5", "", "1234567 T-0099", 260, "janvier 2026|Total Mois 200,000|février 2026|Total Mois 60,000|Total Général 260,000")>
-    <InlineData("option6", "", "T-0101 1234568 T-0102 1234500", 365, "avril 2026|Total Mois 150,000|mai 2026|Total Mois 100,000|juin 2026|Total Mois 75,000|juillet 2026|Total Mois 40,000|Total Général 365,000")>
-    <InlineData("option1", "TRT", "T-0099 T-0101 T-0102", 285, "février 2026|Total Mois 60,000|avril 2026|Total Mois 150,000|juin 2026|Total Mois 75,000|Total Général 285,000")>
-    <InlineData("option6", "CHQ", "1234568 1234500", 140, "mai 2026|Total Mois 100,000|juillet 2026|Total Mois 40,000|Total Général 140,000")>
+    <InlineData("option5", "", "1234567 T-0099", 260, "janvier 2026|Total Mois 200.000|février 2026|Total Mois 60.000|Total Général 260.000")>
+    <InlineData("option6", "", "T-0101 1234568 T-0102 1234500", 365, "avril 2026|Total Mois 150.000|mai 2026|Total Mois 100.000|juin 2026|Total Mois 75.000|juillet 2026|Total Mois 40.000|Total Général 365.000")>
+    <InlineData("option1", "TRT", "T-0099 T-0101 T-0102", 285, "février 2026|Total Mois 60.000|avril 2026|Total Mois 150.000|juin 2026|Total Mois 75.000|Total Général 285.000")>
+    <InlineData("option6", "CHQ", "1234568 1234500", 140, "mai 2026|Total Mois 100.000|juillet 2026|Total Mois 40.000|Total Général 140.000")>
     Public Sub OptionsAndPaymentTypeFilterGridAndPrint(opt As String, typ As String, nums As String, sum As Decimal, printed As String)
         Dim f = Open()
         f.typp.Text = typ

@@ -27,6 +27,7 @@ Public Class StandIn
             .WorkingDirectory = Root, .UseShellExecute = False, .RedirectStandardOutput = True}
         proc = Process.Start(psi)
         AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() proc.Kill()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() proc.Kill()
         Dim line = proc.StandardOutput.ReadLine()
         While Not line.StartsWith("listening")
             line = proc.StandardOutput.ReadLine()
