@@ -5,6 +5,7 @@ Public Class frmPrint
 
     Public Sub New()
         Me.Text = "Aperçu"
+        Me.ClientSize = New Size(900, 700)
         Me.WindowState = FormWindowState.Maximized
         Me.Controls.Add(DocumentViewer1)
     End Sub
