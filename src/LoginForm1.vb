@@ -34,6 +34,7 @@ Public Class LoginForm1
             loginste = ste.Text
             listartdev.Show()
             listartdev.Focus()
+            Me.Close()
             Return
         End If
 

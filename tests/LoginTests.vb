@@ -19,11 +19,10 @@ Public Class LoginTests
         Assert.Empty(StandIn.Messages(Sub() f.OK.PerformClick()))
         Dim cat = MyProject.Forms.listartdev
         Assert.True(cat.Visible)
-        Assert.False(f.Visible)
+        Assert.True(f.IsDisposed)
         Assert.Equal("C001", cat.clif.Text)
         Assert.Equal("C001", loginste)
         Assert.True(cat.gvFournisseur.RowCount > 0)
         cat.Close()
-        f.Close()
     End Sub
 End Class
