@@ -140,6 +140,7 @@ Partial Public Class frmechc
             Dim group As New GroupHeaderBand
             rep.Bands.Add(group)
 
+            group.GroupFields.Add(New GroupField("ann"))
             Dim gfld As New GroupField("moisN")
             group.GroupFields.Add(gfld)
 

@@ -165,6 +165,7 @@ Partial Public Class frmechc
 
             Dim groupHeader1 As New DevExpress.XtraReports.UI.GroupHeaderBand()
             report.Bands.Add(groupHeader1)
+            groupHeader1.GroupFields.Add(New DevExpress.XtraReports.UI.GroupField("ann"))
             Dim groupField1 As New DevExpress.XtraReports.UI.GroupField("moisN")
             groupHeader1.GroupFields.Add(groupField1)
             Dim sortField As New DevExpress.XtraReports.UI.GroupField("echd")

@@ -352,12 +352,11 @@ Public Class frmlistcmd
                 remdf = 0
 
                 ' Totals are recomputed from the stored order lines, not from the loop above.
-                ' Example: qty 12, price 20, remdf 10 gives 216 net, remise 21.6, and VAT 41.04 at
+                ' Example: qty 12, price 20, remdf 10 gives 216 net, remise 24, and VAT 41.04 at
                 ' tvadf 19.
                 uhdf = CDbl(dt.Rows(iii).Item("qtedf")) * CDbl(dt.Rows(iii).Item("prxhtvdf"))
-                uhdf = uhdf - uhdf * CDbl(dt.Rows(iii).Item("remdf")) / 100
-                ' The discount amount is taken as a percentage of the already discounted amount.
                 remdf = uhdf * CDbl(dt.Rows(iii).Item("remdf")) / 100
+                uhdf = uhdf - uhdf * CDbl(dt.Rows(iii).Item("remdf")) / 100
                 uhdf = uhdf + uhdf * CDbl(dt.Rows(iii).Item("fdcdf")) / 100
 
                 totht = totht + uhdf

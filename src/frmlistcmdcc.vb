@@ -325,8 +325,8 @@ Public Class frmlistcmdcc
                 prxhtvf = 0
                 prxttcf = 0
                 prxhtvf = CDbl(tblcmdeclipp.Rows(j)("qtedf")) * CDbl(tblcmdeclipp.Rows(j)("prxhtvdf"))
-                prxhtvf = prxhtvf - prxhtvf * CDbl(tblcmdeclipp.Rows(j)("remdf")) / 100
                 prxttcf = prxhtvf * CDbl(tblcmdeclipp.Rows(j)("remdf")) / 100
+                prxhtvf = prxhtvf - prxhtvf * CDbl(tblcmdeclipp.Rows(j)("remdf")) / 100
                 ' fdcdf is written as 0 above, so this adds nothing for lines created here.
                 prxhtvf = prxhtvf + prxhtvf * CDbl(tblcmdeclipp.Rows(j)("fdcdf")) / 100
                 tqtef = tqtef + prxhtvf

@@ -554,10 +554,10 @@ Partial Public Class listartdevc
                 ' customer. It uses the artdf value just filled above, so it must stay after that
                 ' block. Only the first row is used, and the query has no ORDER BY, so with
                 ' several matching lines which one is used is not fixed.
+                qted.Text = 0
                 dtArt = selectFunc("dcmdeclipp", "select dcmdeclipp.numdf,dcmdeclipp.artdf,dcmdeclipp.qtedf from dcmdeclipp inner join cmdeclipp on (dcmdeclipp.numdf=cmdeclipp.numf) where  dcmdeclipp.artdf='" & Replace(artdf.Text, "'", "''") & "' and cmdeclipp.clif='" & Replace(clif.Text, "'", "''") & "' and cmdeclipp.numfact=0 and cmdeclipp.utlc='" & v & "'", CN_DB)
                 If dtArt.Rows.Count <> 0 Then
                     If dtArt.Rows(0).Item("qtedf") IsNot DBNull.Value Then
-                        ' When no order line is found, qted keeps its previous text.
                         qted.Text = CDbl(dtArt.Rows(0).Item("qtedf"))
                     End If
                 End If
@@ -608,7 +608,8 @@ Partial Public Class listartdevc
             MS.Write(bytBLOBData, 0, bytBLOBData.Length)
             ' A Bitmap built from a stream needs that stream to stay open while the image is in
             ' use, so MS is not closed here.
-            ImgBin = New Bitmap(MS)
+            ' With no picture the stream stays empty and no bitmap is made (Mono's Bitmap, unlike .NET's, does not refuse it).
+            If MS.Length > 0 Then ImgBin = New Bitmap(MS)
             ret = New frmViewImg
             ret.image = ImgBin
             ret.ShowDialog()

@@ -191,8 +191,8 @@ Partial Public Class listartdevc
                     hht = 0
                     rml = 0
                     hht = CDbl(R.Rows(jj).Item("qtedf")) * CDbl(R.Rows(jj).Item("prxhtvdf"))
-                    hht = hht - hht * CDbl(R.Rows(jj).Item("remdf")) / 100
                     rml = hht * CDbl(R.Rows(jj).Item("remdf")) / 100
+                    hht = hht - hht * CDbl(R.Rows(jj).Item("remdf")) / 100
                     hht = hht + hht * CDbl(R.Rows(jj).Item("fdcdf")) / 100
                     htf = htf + hht
                     remise = remise + rml
@@ -273,8 +273,8 @@ Partial Public Class listartdevc
                 hht = 0
                 rml = 0
                 hht = CDbl(R.Rows(yyz).Item("qtedf")) * CDbl(R.Rows(yyz).Item("prxhtvdf"))
-                hht = hht - hht * CDbl(R.Rows(yyz).Item("remdf")) / 100
                 rml = hht * CDbl(R.Rows(yyz).Item("remdf")) / 100
+                hht = hht - hht * CDbl(R.Rows(yyz).Item("remdf")) / 100
                 hht = hht + hht * CDbl(R.Rows(yyz).Item("fdcdf")) / 100
                 htf = htf + hht
                 remise = remise + rml

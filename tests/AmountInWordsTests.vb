@@ -2,6 +2,11 @@ Imports System.Globalization
 Imports System.Threading
 
 Public Class AmountInWordsTests
+    ' chiffrelettre lies in Module1, whose connections read the settings once: the stand-in comes first.
+    Public Sub New()
+        StandIn.Start()
+    End Sub
+
     ' The program runs chiffrelettre after listartdev's Load has set the decimal separator to ".".
     Private Shared Function Words(ByVal amount As String) As String
         Dim ci As New CultureInfo("fr-FR")

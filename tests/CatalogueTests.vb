@@ -108,6 +108,34 @@ Public Class CatalogueTests
         f.Close()
     End Sub
 
+    ' PF200 has no picture: the enlarged view gets no broken bitmap and the catalogue stays usable.
+    <Fact>
+    Public Sub PictureDoubleClickWithoutAPictureLeavesTheCatalogueUsable()
+        Dim f = Open("C009")
+        Dim views = 0, big As Image = Nothing
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each v In Application.OpenForms.OfType(Of frmViewImg)().ToList()
+                                   views += 1
+                                   big = v.PictureBox1.Image
+                                   v.Close()
+                               Next
+                           End Sub
+        t.Start()
+        f.gvFournisseur.FocusedRowHandle = 2
+        Fire(f.gcFournisseur, "OnDoubleClick")
+        Fire(f.PictureBox1, "OnDoubleClick")
+        t.Dispose()
+        Assert.Equal(1, views)
+        Assert.Null(big)
+        Assert.True(f.Visible)
+        f.gvFournisseur.FocusedRowHandle = 1
+        Fire(f.gcFournisseur, "OnDoubleClick")
+        Assert.Equal("PF100", f.artdf.Text)
+        f.Button3.PerformClick()
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub PromotionsListTheArticlesWithAPriceBreak()
         Dim f = Open("C009")

@@ -23,7 +23,7 @@ Public Class NewArrivalTests
         Return MyProject.Forms.listartdevc
     End Function
 
-    ' kind: 1 double-click, 2 key down, on row r.
+    ' kind: 1 double-click, 3 key up, on row r.
     Private Shared Sub Raise(gv As GridView, kind As Integer, r As Integer)
         gv.FocusedRowHandle = r
         gv.GetType().GetMethod("Raise", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(gv, {kind, New KeyEventArgs(Keys.Down)})
@@ -108,10 +108,13 @@ Public Class NewArrivalTests
     <Fact>
     Public Sub RowShowsItsEquivalentsAndPictureEnlarged()
         Dim f = Open("C001"), gv = f.gvFournisseur
-        Raise(gv, 2, Row(gv, "Code", "FG520"))
+        ' The arrow key moves to FG520 on key down; its equivalents, not DF310's, show.
+        gv.FocusedRowHandle = Row(gv, "Code", "DF310")
+        Fire(f.gcFournisseur.Controls(0), "KeyDown", New KeyEventArgs(Keys.Down))
+        Fire(f.gcFournisseur.Controls(0), "KeyUp", New KeyEventArgs(Keys.Down))
         Assert.Equal("FH500 10.000 Disp", Grid(f.gvgrid, "Code", "Prix.HTVA", "Disp"))
         Assert.Null(f.PictureBox1.Image)
-        Raise(gv, 2, Row(gv, "Code", "AM700"))
+        Raise(gv, 3, Row(gv, "Code", "AM700"))
         Assert.Equal("", Grid(f.gvgrid, "Code"))
         Assert.Equal(16, f.PictureBox1.Image.Width)
         Dim big As Drawing.Image = Nothing
@@ -141,21 +144,23 @@ Public Class NewArrivalTests
         Assert.Equal("3", f.qted.Text)
         f.qtedf.Text = "2"
         Assert.Equal({"Article Ajouté Avec succé"}, StandIn.Messages(Sub() f.Button4.PerformClick()))
-        Raise(gv, 2, Row(gv, "Code", "PH710"))
+        ' PH710 is not in the basket: "Article Au Panier" is 0, not AM700's quantity. ANNULER clears the panel.
+        Raise(gv, 1, Row(gv, "Code", "PH710"))
+        Assert.Equal("0", f.qted.Text)
+        f.Button3.PerformClick()
+        Assert.False(f.GroupBox1.Visible)
+        Assert.Equal("", f.artdf.Text & f.achi.Text)
+        Raise(gv, 3, Row(gv, "Code", "PH710"))
         Raise(f.gvgrid, 1, 0)
         Assert.False(f.GroupBox1.Visible)
-        Raise(gv, 2, Row(gv, "Code", "FG520"))
+        Raise(gv, 3, Row(gv, "Code", "FG520"))
         Raise(f.gvgrid, 1, 0)
         Assert.Equal("FH500 DOS-2026-02", f.artdf.Text & " " & f.achi.Text)
         f.qtedf.Text = "1"
         f.Button4.PerformClick()
         Dim n = Flat("select numf from cmdeclipp where clif='C062'")
-        Assert.Equal("61 61 DOS-2026-01 0 34.300 5.341 39.641", Flat("select utlc, utlf, achi, numfact, htvaf, tvaf, ttcf from cmdeclipp where clif='C062'"))
+        Assert.Equal("61 61 DOS-2026-01 0 34.300 0.700 35.000 5.341 39.641", Flat("select utlc, utlf, achi, numfact, htvaf, remise, bashtva, tvaf, ttcf from cmdeclipp where clif='C062'"))
         Assert.Equal("1 AM700 5.000 5.000 2.000 DOS-2026-01|2 FH500 1.000 10.000 2.000 DOS-2026-02", Flat("select inddf, artdf, qtedf, prxhtvdf, remdf, achi from dcmdeclipp where numdf=" & n & " order by inddf"))
-        Raise(gv, 1, Row(gv, "Code", "PH710"))
-        f.Button3.PerformClick()
-        Assert.False(f.GroupBox1.Visible)
-        Assert.Equal("", f.artdf.Text & f.achi.Text)
         f.Button1.PerformClick()
         Assert.False(f.Visible)
     End Sub
@@ -187,7 +192,7 @@ Public Class NewArrivalTests
         Dim other = Flat("select * from cmdeclip where numf=" & n)
         Dim mail = Mailbox()
         Assert.Equal({"Etes.vous sur de confirmez cette commande", "Commande Ajouté Avec succé"}, StandIn.Messages(Sub() MyProject.Forms.frmlistcmdcc.Button5.PerformClick()))
-        Assert.Equal("C061 CC 61 DOS-2026-01 426.800 12.804 439.604 81.092 507.892 0000061A/M/000 61 rue du Test, Villeneuve",
+        Assert.Equal("C061 CC 61 DOS-2026-01 426.800 13.200 440.000 81.092 507.892 0000061A/M/000 61 rue du Test, Villeneuve",
                      Flat("select clif, flgf, utlc, achi, htvaf, remise, bashtva, tvaf, ttcf, codtvaf, adrclif from cmdecli where numf=" & n))
         Assert.Equal("1 AM700 60.000 4.000 3.000 232.800 60.000|2 PH710 1.000 200.000 3.000 194.000 1.000",
                      Flat("select inddf, artdf, qtedf, prxhtvdf, remdf, tothtva, qtedl from dcmdecli where numdf=" & n & " order by inddf"))

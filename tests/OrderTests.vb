@@ -73,7 +73,7 @@ Public Class OrderTests
         cat.SimpleButton1.PerformClick()
         Dim n = CInt(Sql("select max(numf) as m from cmdeclip").Rows(0)(0)) + 1
         Assert.Equal({"Etes.vous sur de confirmez cette commande", "Commande Ajouté Avec succé"}, StandIn.Messages(Sub() MyProject.Forms.frmlistcmd.Button5.PerformClick()))
-        Assert.Equal("C051 11/06/2026 1024.2 70.506 1094.706 192.222 1216.422", Flat("select clif, convert(varchar,datf,103), htvaf, remise, bashtva, tvaf, ttcf from cmdeclip where numf=" & n))
+        Assert.Equal("C051 11/06/2026 1024.2 75.8 1100 192.222 1216.422", Flat("select clif, convert(varchar,datf,103), htvaf, remise, bashtva, tvaf, ttcf from cmdeclip where numf=" & n))
         Assert.Equal("1 PF100 90 7 1004.4|2 FA510 5 1 19.8", Flat("select inddf, artdf, prxhtvdf, remdf, tothtva from dcmdeclip where numdf=" & n & " order by inddf"))
         Assert.Equal(n, CInt(Sql("select cmdeclip from dernn").Rows(0)(0)))
         Assert.Equal(n, CInt(Sql("select numfact from cmdeclipp where numf=51").Rows(0)(0)))

@@ -36,7 +36,7 @@ Public Class ScheduleTests
 
     ' The month headers with their "Total Mois" lines, then "Total Général", spaces squeezed.
     Private Shared Function Totals(t As String) As String
-        Return String.Join("|", t.Split(vbLf).Select(Function(l) String.Join(" ", l.Split(" "c, vbCr).Where(Function(w) w <> ""))).Where(Function(l) l.Contains("Total") OrElse l.EndsWith(" 2026")))
+        Return String.Join("|", t.Split(vbLf).Select(Function(l) String.Join(" ", l.Split(" "c, vbCr).Where(Function(w) w <> ""))).Where(Function(l) l.Contains("Total") OrElse l.EndsWith(" 2026") OrElse l.EndsWith(" 2027")))
     End Function
 
     <Fact>
@@ -59,6 +59,22 @@ Public Class ScheduleTests
         f.Close()
         Assert.Contains("Garage Dupont et Fils", t.Split(vbLf).Single(Function(l) l.Contains("Par")))
         Assert.Equal("janvier 2026|Total Mois 200.000|février 2026|Total Mois 60.000|avril 2026|Total Mois 150.000|mai 2026|Total Mois 100.000|juin 2026|Total Mois 75.000|juillet 2026|Total Mois 40.000|Total Général 625.000", Totals(t))
+    End Sub
+
+    ' January of two years: two groups, each with its own total, year by year; without a payment type and with one (aff33).
+    <Fact>
+    Public Sub PrintKeepsTheSameMonthOfTwoYearsApart()
+        selectFunc("t", "insert into echeancier (cli, ncli, typ, tir, mnt, numchq, bnk, nbnk, ech, ver) values ('C001', 'Garage Dupont et Fils', 'TRT', 'Jean Dupont', 25, 'T-0200', 'CDL', 'Crédit des Lavandes', '20270110', 'Non')", Cn_DB)
+        Try
+            Dim f = Open()
+            f.dtd.Text = "01/01/2026" : f.dtf.Text = "31/01/2027"
+            Assert.Equal("janvier 2026|Total Mois 200.000|février 2026|Total Mois 60.000|avril 2026|Total Mois 150.000|mai 2026|Total Mois 100.000|juin 2026|Total Mois 75.000|juillet 2026|Total Mois 40.000|janvier 2027|Total Mois 25.000|Total Général 650.000", Totals(Print(f)))
+            f.typp.Text = "TRT"
+            Assert.Equal("février 2026|Total Mois 60.000|avril 2026|Total Mois 150.000|juin 2026|Total Mois 75.000|janvier 2027|Total Mois 25.000|Total Général 310.000", Totals(Print(f)))
+            f.Close()
+        Finally
+            selectFunc("t", "delete from echeancier where numchq='T-0200'", Cn_DB)
+        End Try
     End Sub
 
     ' The options reload the grid; a payment type filters grid (aff11) and print (aff33).
