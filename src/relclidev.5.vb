@@ -127,6 +127,8 @@ Partial Public Class relclidev
 
 
                         mont1 = pump_cu * remise / 100
+                        tothtva.Text = CDbl(tothtva.Text) + pump_cu * qte_bl
+                        totrem.Text = CDbl(totrem.Text) + mont1 * qte_bl
                         pump_cu = pump_cu - (pump_cu * remise) / 100
                         mont = pump_cu + (pump_cu * fodec / 100)
                         mont = mont * qte_bl
@@ -192,6 +194,8 @@ Partial Public Class relclidev
                         End If
 
                         mont1 = pump_cu * remise / 100
+                        tothtva.Text = CDbl(tothtva.Text) + pump_cu * qte_bl
+                        totrem.Text = CDbl(totrem.Text) + mont1 * qte_bl
                         pump_cu = pump_cu - (pump_cu * remise) / 100
                         mont = pump_cu + (pump_cu * fodec / 100)
                         mont = mont * qte_bl

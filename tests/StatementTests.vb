@@ -107,12 +107,12 @@ Public Class StatementTests
         Dim r = OpenStatement()
         r.option11.Checked = True
         Dim t = Print(r, "TL")
-        For Each s In {"FACTURE A TERME", "FT1", "B.Livraison 10/03/2026 250.000 41.500 291.500", "AVOIR.BL 15/03/2026 -10.000 -0.700 -10.700", "7 40.000 2.800", "19 200.000 38.000", "TTC 281.400", "DEUX CENTS QUATRE-VINGT-UN DINARS QUATRE CENTS MILLIMES"}
+        For Each s In {"FACTURE A TERME", "FT1", "Base HTVA 240.000 Remise 0.000", "B.Livraison 10/03/2026 250.000 41.500 291.500", "AVOIR.BL 15/03/2026 -10.000 -0.700 -10.700", "7 40.000 2.800", "19 200.000 38.000", "TTC 281.400", "DEUX CENTS QUATRE-VINGT-UN DINARS QUATRE CENTS MILLIMES"}
             Assert.Contains(s, t)
         Next
         ' Opened after the term invoice, the note keeps none of its totals (timbre, base).
         t = Print(r, "BL")
-        For Each s In {"BON DE LIVRAISON", "BL 202", "1 PF200", "1.000 100.000 10.000 19 90.000", "Base HTVA 110.000", "7 10.000 0.700", "19 90.000 17.100", "TTC 117.800", "CENT DIX-SEPT DINARS HUIT CENTS MILLIMES"}
+        For Each s In {"BON DE LIVRAISON", "BL 202", "1 PF200", "1.000 100.000 10.000 19 90.000", "Base HTVA 110.000", "Totl TVA 17.800 Timbre 0.000", "7 10.000 0.700", "19 90.000 17.100", "TTC 117.800", "CENT DIX-SEPT DINARS HUIT CENTS MILLIMES"}
             Assert.Contains(s, t)
         Next
         r.Close()

@@ -127,7 +127,7 @@ Namespace DevExpress.XtraGrid
             For Each c In view.Columns
                 Dim r = Grid.GetColumnDisplayRectangle(c.C.Index, False)
                 Dim t = String.Join(" ", c.Summary.Select(Function(i) i.Text))
-                If r.Width > 0 AndAlso t <> "" Then e.Graphics.DrawString(t, Font, Brushes.Black, New RectangleF(r.X, 4, Math.Max(r.Width, 200), 20))
+                If r.Width > 0 AndAlso t <> "" Then e.Graphics.DrawString(t, If(Grid.DefaultCellStyle.Font, Font), Brushes.Black, New RectangleF(r.X, 4, r.Width, 20), New StringFormat(StringFormatFlags.NoWrap))
             Next
         End Sub
 
