@@ -113,7 +113,7 @@ Partial Public Class listartdev
         CssCommand.Parameters.AddWithValue("@cod", artdf.Text)
         MyImg = CssCommand.ExecuteScalar
         StrImage.Write(MyImg, 0, MyImg.Length)
-        ' With no picture the stream stays empty and no bitmap is made (Mono's Bitmap, unlike .NET's, does not refuse it).
+        ' No picture leaves the stream empty: no bitmap, as on .NET (Mono's Bitmap does not refuse it).
         If StrImage.Length > 0 Then a = New Bitmap(StrImage)
         img = New frmViewImg()
         img.image = a

@@ -225,8 +225,8 @@ Partial Public Class listartdevc
         End If
     End Sub
     ''' <summary>
-    ''' Runs on every key released in the article grid, once the row has moved. It reloads the equivalents and the picture
-    ''' for the selected article, opening two new connections each time.
+    ''' Runs on every key released in the article grid, once the row has moved. It reloads the
+    ''' equivalents and the picture for the selected article, opening two new connections each time.
     ''' </summary>
     Private Sub gvFournisseur_KeyDown(sender As Object, e As KeyEventArgs) Handles gvFournisseur.KeyUp
         ' Any failure makes execution continue with the next statement. This can happen with no

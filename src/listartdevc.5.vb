@@ -608,7 +608,7 @@ Partial Public Class listartdevc
             MS.Write(bytBLOBData, 0, bytBLOBData.Length)
             ' A Bitmap built from a stream needs that stream to stay open while the image is in
             ' use, so MS is not closed here.
-            ' With no picture the stream stays empty and no bitmap is made (Mono's Bitmap, unlike .NET's, does not refuse it).
+            ' No picture leaves the stream empty: no bitmap, as on .NET (Mono's Bitmap does not refuse it).
             If MS.Length > 0 Then ImgBin = New Bitmap(MS)
             ret = New frmViewImg
             ret.image = ImgBin
