@@ -82,22 +82,28 @@ Public Class CatalogueTests
         f.Close()
     End Sub
 
+    ' Double-clicks the picture box; gives the image of each enlarged view (frmViewImg) it opened, closing it.
+    Private Shared Function Enlarged(f As listartdev) As List(Of Image)
+        Dim shown As New List(Of Image)
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each v In Application.OpenForms.OfType(Of frmViewImg)().ToList()
+                                       shown.Add(v.PictureBox1.Image)
+                                       v.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            Fire(f.PictureBox1, "OnDoubleClick")
+        End Using
+        Return shown
+    End Function
+
     <Fact>
     Public Sub ArticleRowShowsEquivalentsAndPicture()
         Dim f = Open("C009")
-        Dim big As Bitmap = Nothing
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each v In Application.OpenForms.OfType(Of frmViewImg)().ToList()
-                                   big = v.PictureBox1.Image
-                                   v.Close()
-                               Next
-                           End Sub
-        t.Start()
         f.gvFournisseur.FocusedRowHandle = 1
         Fire(f.gcFournisseur, "OnDoubleClick")
-        Fire(f.PictureBox1, "OnDoubleClick")
-        t.Dispose()
+        Dim big As Bitmap = Enlarged(f).Single()
         Assert.Equal(Color.FromArgb(255, 200, 40, 40), big.GetPixel(0, 0))
         Fire(f.gcFournisseur, "OnClick")
         Assert.Equal("PF200|100.000|Disp", Col(f.gvgrid, "Code") & "|" & Col(f.gvgrid, "Prix.HTVA") & "|" & Col(f.gvgrid, "Disp"))
@@ -112,22 +118,9 @@ Public Class CatalogueTests
     <Fact>
     Public Sub PictureDoubleClickWithoutAPictureLeavesTheCatalogueUsable()
         Dim f = Open("C009")
-        Dim views = 0, big As Image = Nothing
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each v In Application.OpenForms.OfType(Of frmViewImg)().ToList()
-                                   views += 1
-                                   big = v.PictureBox1.Image
-                                   v.Close()
-                               Next
-                           End Sub
-        t.Start()
         f.gvFournisseur.FocusedRowHandle = 2
         Fire(f.gcFournisseur, "OnDoubleClick")
-        Fire(f.PictureBox1, "OnDoubleClick")
-        t.Dispose()
-        Assert.Equal(1, views)
-        Assert.Null(big)
+        Assert.Null(Enlarged(f).Single())
         Assert.True(f.Visible)
         f.gvFournisseur.FocusedRowHandle = 1
         Fire(f.gcFournisseur, "OnDoubleClick")
