@@ -7,6 +7,7 @@ Public Class LoginForm1
         Dim dtb As New DataTable
         dtb = selectFunc("client", "select * from client where adm='" & usern.Text.Replace("'", "''") & "'", Cn_DB)
         If dtb.Rows.Count <> 0 Then
+            pswd.Text = "" : nste.Text = "" : ste.Text = ""
             If dtb.Rows(0)("pswd") IsNot DBNull.Value Then
                 pswd.Text = dtb.Rows(0)("pswd")
             End If
@@ -46,6 +47,7 @@ Public Class LoginForm1
                 Dim dtb As New DataTable
                 dtb = selectFunc("client", "select * from client where adm='" & usern.Text.Replace("'", "''") & "'", Cn_DB)
                 If dtb.Rows.Count <> 0 Then
+                    pswd.Text = "" : nste.Text = "" : ste.Text = ""
                     If dtb.Rows(0)("pswd") IsNot DBNull.Value Then
                         pswd.Text = dtb.Rows(0)("pswd")
                     End If
