@@ -23,11 +23,11 @@ Public Class frmcns
         gvFournisseur.Columns(4).Width = 110
     End Sub
     Sub aff1()
+        Dim cnnse As SqlConnection = Nothing
         Try
             initgrid()
 
             base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
-            Dim cnnse As SqlConnection
             cnnse = New SqlConnection(base1)
             cnnse.Open()
             initgrid()
@@ -63,6 +63,8 @@ Public Class frmcns
             ' On any failure the message is shown and the grid keeps the empty table that initgrid
             ' just built.
             MsgBox(Err.Description)
+        Finally
+            If cnnse IsNot Nothing Then cnnse.Dispose()
         End Try
     End Sub
 End Class
