@@ -143,6 +143,7 @@ Public Class frmcnsdev
             Loop While j <= s
 
             connection = New SqlClient.SqlConnection(connetionStr)
+            Using connection
             connection.Open()
 
 
@@ -228,6 +229,7 @@ Public Class frmcnsdev
                 reader.Close()
                 command.Dispose()
             End If
+            End Using
         Catch ex As Exception
             MsgBox(Err.Description)
 
