@@ -8,10 +8,10 @@ Partial Public Class frmechc
     ''' the verified filter differ between them.
     ''' </summary>
     Sub aff11()
+        Dim drr10 As SqlDataReader = Nothing
         Try
 
             Dim com10 As SqlCommand
-            Dim drr10 As SqlDataReader
             Dim req11 As String
             Dim dtFournisseurRow As DataRow
 
@@ -190,12 +190,11 @@ Partial Public Class frmechc
 
             Else
 
-                ' With no client code, no client bound is applied, so all clients are listed. The
-                ' regular-payment branch here compares only echd<=@dtf, while the other two
-                ' branches use both dates.
+                ' With no client code, no client bound is applied, so all clients are listed. All
+                ' three branches use both dates.
                 If option6.Checked = True Then
                     req11 = "select clid,nclid,typd,nbnkd,mntd,chqd,echd,tird,libd from( select year(echd) as ann, month(echd) as mois,clid,nclid,typd,tird,mntd,chqd,bnkd,nbnkd,echd,'Règlement' as libd from dcaisse inner join types on (dcaisse.typd=types.type ) " _
- & " where dcaisse.typd=@typp and   echd<=@dtf and types.ech='Oui' and verd<>'Oui' " _
+ & " where dcaisse.typd=@typp and   echd>=@dtd and echd<=@dtf and types.ech='Oui' and verd<>'Oui' " _
  & " UNION ALL select year(echd) as ann, month(echd) as mois,clid,nclid,typd,tird,mntd,chqd,bnkd,nbnkd,echd,'Contre Impayé' as libd from dcaissei inner join types on (dcaissei.typd=types.type ) " _
  & " where dcaissei.typd=@typp and   echd>=@dtd and echd<=@dtf  and types.ech='Oui' and verd<>'Oui'" _
  & " UNION ALL select year(echeancier.ech) as ann, month(echeancier.ech) as mois,cli ,ncli as nclid,typ as typd,tir as trird, mnt as mntd,numchq as chqd,bnk as bnkd,nbnk as nbnkd,echeancier.ech as echd,'Ancien Echéancier' as libd from echeancier " _
@@ -326,6 +325,7 @@ Partial Public Class frmechc
             ' On any failure, the worker started above is asked to stop before the message
             ' appears. The error is shown through Err.Description rather than ex.
             BackgroundWorker1.CancelAsync()
+            If drr10 IsNot Nothing AndAlso Not drr10.IsClosed Then drr10.Close()
             MsgBox(Err.Description)
         End Try
 
