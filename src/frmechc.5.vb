@@ -128,7 +128,7 @@ Partial Public Class frmechc
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
 
@@ -230,7 +230,7 @@ Partial Public Class frmechc
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
 
