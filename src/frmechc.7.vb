@@ -182,6 +182,7 @@ Partial Public Class frmechc
 
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm()
         Catch ex As Exception
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             MsgBox(Err.Description)
         End Try
     End Sub
