@@ -87,7 +87,7 @@ Partial Public Class listartdev
 
 
             base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
-            Dim con As New SqlConnection(base1)
+            Using con As New SqlConnection(base1)
             con.Open()
 
 
@@ -315,6 +315,7 @@ Partial Public Class listartdev
                     Redfr.Dispose()
                 End If
             End If
+            End Using
 
 
             SplashScreenManager.CloseForm(False)
