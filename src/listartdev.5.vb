@@ -49,6 +49,7 @@ Partial Public Class listartdev
                 utlc = "60"
 
                 utlc = "60"
+                ddat.Text = ""
                 ' Only unbilled orders (numfact = 0) of the client in clif with utlc "60" count.
                 ' If several match, the first row returned is used.
                 qted.Text = 0
@@ -112,6 +113,8 @@ Partial Public Class listartdev
         ' The article code is passed as a parameter rather than joined into the SQL.
         CssCommand.Parameters.AddWithValue("@cod", artdf.Text)
         MyImg = CssCommand.ExecuteScalar
+        CssCommand.Dispose()
+        Cnx.Close()
         StrImage.Write(MyImg, 0, MyImg.Length)
         ' No picture leaves the stream empty: no bitmap, as on .NET (Mono's Bitmap does not refuse it).
         If StrImage.Length > 0 Then a = New Bitmap(StrImage)
