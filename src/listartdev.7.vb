@@ -209,18 +209,17 @@ Partial Public Class listartdev
 
             base1 = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
 
-            Dim cnbase As New SqlClient.SqlConnection(base1)
+            Using cnbase As New SqlClient.SqlConnection(base1)
             cnbase.Open()
             dt = New DataTable
             initgrid()
 
             Dim scmd As String = "select cod,codefour,nfam,libf,tva,cast (pvhtva as numeric (10,3)),cast (prxs as numeric (10,3)),qtes,img=(SELECT [img] FROM artimag WHERE articles.[cod] = artimag.[cod]),' ',(stk + stkmag),' ',' ' FROM articles inner join famille on (articles.fam=famille.codefamille) where  (articles.b2B='" & blb & "') and (articles.qtes <>0) and famille.b2b='" & blb & "' order by cod"
-            Dim code As New SqlClient.SqlCommand(scmd, cnbase)
+            Using code As New SqlClient.SqlCommand(scmd, cnbase)
 
             code.ExecuteNonQuery()
 
-            Dim adapter As SqlClient.SqlDataReader
-            adapter = code.ExecuteReader
+            Using adapter As SqlClient.SqlDataReader = code.ExecuteReader
 
             dtfournisseur.Rows.Clear()
 
@@ -270,7 +269,10 @@ Partial Public Class listartdev
             SplashScreenManager.CloseForm(False)
 
             adapter.Close()
+            End Using
             code.Dispose()
+            End Using
+            End Using
 
             SplashScreenManager.CloseForm(False)
         Catch ex As Exception
