@@ -23,11 +23,11 @@ Partial Public Class listartdevc
     ''' below.
     ''' </summary>
     Sub aff1()
+        Dim connection As SqlClient.SqlConnection = Nothing
+        Dim dat As SqlClient.SqlDataReader = Nothing
         Try
             Dim connetionString As String
-            Dim connection As SqlClient.SqlConnection
             Dim command As SqlClient.SqlCommand
-            Dim dat As SqlClient.SqlDataReader
 
             connetionString = ConfigurationManager.ConnectionStrings("gestcomar").ConnectionString
             connection = New SqlClient.SqlConnection(connetionString)
@@ -76,7 +76,8 @@ Partial Public Class listartdevc
                 End If
 
                 ' Reader columns 0 to 7 shift one place right into dr(1) to dr(8), because dr(0)
-                ' holds the image flag. Reader columns 9 and 10 are not copied.
+                ' holds the image flag. Reader column 9 is not copied; column 10, the stock sum, gives
+                ' the availability below.
                 dr(1) = dat.GetValue(0)
                 dr(2) = dat.GetValue(1)
                 dr(3) = dat.GetValue(2)
@@ -87,7 +88,7 @@ Partial Public Class listartdevc
 
                 dr(8) = dat.GetValue(7)
 
-                max = 10
+                max = If(IsDBNull(dat.GetValue(10)), 0, dat.GetValue(10))
                 If max > 0 Then
                     dr(9) = "Disp"
                 Else
@@ -106,7 +107,11 @@ Partial Public Class listartdevc
         Catch ex As Exception
             ' Inside this Catch, Err.Description carries the message of the exception that was
             ' caught.
+            If SplashScreenManager.Default IsNot Nothing Then SplashScreenManager.CloseForm(False)
             MsgBox(Err.Description)
+        Finally
+            If dat IsNot Nothing Then dat.Close()
+            If connection IsNot Nothing Then connection.Close()
         End Try
     End Sub
 
