@@ -271,9 +271,8 @@ Partial Public Class listartdevc
             Dim drows As DataRow = dtfournisseur1.NewRow
             drows(0) = dread.GetValue(0)
             drows(1) = dread.GetValue(1)
-            ' If the stock sum is NULL, CInt fails and stk keeps the previous row's value (0 for
-            ' the first row).
-            stk = CInt(dread.GetValue(2))
+            ' A NULL stock sum counts as 0.
+            stk = If(dread.IsDBNull(2), 0, CInt(dread.GetValue(2)))
             If stk > 0 Then
                 drows(2) = "Disp"
             Else
@@ -289,6 +288,7 @@ Partial Public Class listartdevc
 
         dread.Close()
         sc.Dispose()
+        sds.Close()
 
         Dim ms As New MemoryStream
         Dim sdsi As New SqlConnection(basei)
@@ -322,6 +322,7 @@ Partial Public Class listartdevc
             Me.PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
 
         End If
+        sdsi.Close()
     End Sub
     ''' <summary>
     ''' Builds the equivalents table. Its four columns match, in order, the four values read from
