@@ -18,6 +18,7 @@ Partial Public Class listartdevc
     ''' </summary>
     Public Sub affart()
 
+        Dim Cnh As SqlConnection = Nothing
         Try
 
             Dim req As String
@@ -26,7 +27,6 @@ Partial Public Class listartdevc
             Dim lon As String
 
 
-            Dim Cnh As SqlConnection
             Dim command As SqlCommand
             Dim drf As SqlDataReader
             Dim Dtm As DataTable
@@ -348,6 +348,8 @@ Partial Public Class listartdevc
             SplashScreenManager.CloseForm(False)
             MsgBox(Err.Description)
 
+        Finally
+            If Cnh IsNot Nothing Then Cnh.Dispose()
         End Try
 
 
