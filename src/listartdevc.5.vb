@@ -277,6 +277,7 @@ Partial Public Class listartdevc
 
                 End If
             End If
+            cnx.Close()
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
 
         Catch ex As Exception
@@ -402,8 +403,10 @@ Partial Public Class listartdevc
 
             dr.Close()
             cmd.Dispose()
+            cnx.Close()
 
         Catch ex As Exception
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             MsgBox(Err.Description)
         End Try
 
@@ -500,8 +503,10 @@ Partial Public Class listartdevc
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             dr.Close()
             cmd.Dispose()
+            cnx.Close()
 
         Catch ex As Exception
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             MsgBox(Err.Description)
         End Try
 
@@ -519,6 +524,7 @@ Partial Public Class listartdevc
         CK = "0202"
         ' A Nothing cell compares equal to "" in Visual Basic, so an empty or null code skips the
         ' whole fill.
+        If gvFournisseur.GetSelectedRows().Length = 0 Then Exit Sub
         i = gvFournisseur.GetRowCellValue(gvFournisseur.GetSelectedRows(0), "Code")
 
         If i <> "" Then
@@ -604,6 +610,7 @@ Partial Public Class listartdevc
 
             'Retrieve BLOB data from first column
             bytBLOBData = Cmd.ExecuteScalar()
+            Cn.Close()
 
             MS.Write(bytBLOBData, 0, bytBLOBData.Length)
             ' A Bitmap built from a stream needs that stream to stay open while the image is in
