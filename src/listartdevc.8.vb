@@ -66,9 +66,6 @@ Partial Public Class listartdevc
             Dim cmp As String = "0202"
             Dim disp As Double = 0
             Dim cd As String = ""
-            ' Cleared first so an article with no open order line shows 0, not the previous
-            ' article's quantity.
-            qted.Text = 0
 
             cd = gvgrid.GetRowCellValue(gvgrid.GetSelectedRows()(0), "Code")
             Dim disponibilite As String = gvgrid.GetRowCellValue(gvgrid.GetSelectedRows()(0), "Disp")
@@ -76,6 +73,9 @@ Partial Public Class listartdevc
             If disponibilite = "N.D" Then
                 Exit Sub
             End If
+            ' Cleared first so an article with no open order line shows 0, not the previous
+            ' article's quantity.
+            qted.Text = 0
             If cd <> "" Then
                 Da = selectFunc("articles", "select * from articles where cod='" & Replace(cd, "'", "''") & "'", Cn_DB)
                 If Da.Rows.Count <> 0 Then
