@@ -87,7 +87,7 @@ Partial Public Class relclidev
                 If dtb8.Rows(i).Item("libdf") IsNot DBNull.Value Then
                     [lib] = [lib] & " " & dtb8.Rows(i).Item("libdf")
                 End If
-                InsertFunc("indic,utl,client,flg,datf,numf,ser,libf,regf,ttcf", "regltrv", "15,'" & cli & "','" & dtb8.Rows(i).Item("clif") & "','" & flg & "','" & dtb8.Rows(i).Item("datf") & "'," & dtb8.Rows(i).Item("numf") & ",'" & dtb8.Rows(i).Item("ser") & "','" & [lib] & "'," & dtb8.Rows(i).Item("ttcf") & ",0", cn_db3)
+                InsertFunc("indic,utl,client,flg,datf,numf,ser,libf,regf,ttcf", "regltrv", "15,'" & cli & "','" & dtb8.Rows(i).Item("clif") & "','" & flg & "','" & dtb8.Rows(i).Item("datf") & "'," & dtb8.Rows(i).Item("numf") & ",'" & dtb8.Rows(i).Item("ser") & "','" & Replace([lib], "'", "''") & "'," & dtb8.Rows(i).Item("ttcf") & ",0", cn_db3)
             Next
             dtb8 = selectFunc("identificationrentreprise", "select * from identificationentreprise", Cn_DB)
             If dtb8.Rows.Count <> 0 Then
