@@ -91,7 +91,7 @@ Partial Public Class relclidev
                         End If
                         aff = Format$(qte_bl, "0.000")
                         Chaine = Len(aff)
-                        Chaine = CDbl(Chaine) - CDbl(nbr)
+                        Chaine = CDbl(Chaine) - CDbl(nbr) - 2
                         aff = Mid(aff, Chaine, 3)
                         If aff = "000" Then
                             aff = Format$(qte_bl, "0")
@@ -157,7 +157,7 @@ Partial Public Class relclidev
                         End If
                         aff = Format$(qte_bl, "0.000")
                         Chaine = Len(aff)
-                        Chaine = CDbl(Chaine) - CDbl(nbr)
+                        Chaine = CDbl(Chaine) - CDbl(nbr) - 2
                         aff = Mid(aff, Chaine, 3)
                         If aff = "000" Then
                             aff = Format$(qte_bl, "0")
