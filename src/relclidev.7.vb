@@ -63,14 +63,13 @@ Partial Public Class relclidev
                 If dt.Rows(0).Item("fdc") IsNot DBNull.Value Then report.remexp.Text = Format(CDbl(dt.Rows(0).Item("fdc")), "0.000")
                 If dt.Rows(0).Item("remise") IsNot DBNull.Value Then report.remise.Text = Format(CDbl(dt.Rows(0).Item("remise")), "0.000")
                 Dim tbh As Double = 0
-                ' These three reads have no DBNull check, so a null in htvaf, fdc or remise throws
-                ' and the preview is never shown. This value replaces the bhtva set above: 100 + 5
-                ' + 10 gives "115.000".
-                tbh = CDbl(dt.Rows(0).Item("htvaf")) + CDbl(dt.Rows(0).Item("fdc")) + CDbl(dt.Rows(0).Item("remise"))
+                ' These three reads count a null in htvaf, fdc or remise as zero. This value
+                ' replaces the bhtva set above: 100 + 5 + 10 gives "115.000".
+                tbh = CDbl(If(IsDBNull(dt.Rows(0).Item("htvaf")), 0, dt.Rows(0).Item("htvaf"))) + CDbl(If(IsDBNull(dt.Rows(0).Item("fdc")), 0, dt.Rows(0).Item("fdc"))) + CDbl(If(IsDBNull(dt.Rows(0).Item("remise")), 0, dt.Rows(0).Item("remise")))
                 report.bhtva.Text = Format(tbh, "0.000")
                 ' The displayed total adds mntr to ttcf and replaces the earlier ttcf text, e.g.
                 ' 119 + 0.6 gives "119.600".
-                report.ttcf.Text = Format(CDbl(dt.Rows(0).Item("ttcf")) + CDbl(dt.Rows(0).Item("mntr")), "0.000")
+                report.ttcf.Text = Format(CDbl(If(IsDBNull(dt.Rows(0).Item("ttcf")), 0, dt.Rows(0).Item("ttcf"))) + CDbl(If(IsDBNull(dt.Rows(0).Item("mntr")), 0, dt.Rows(0).Item("mntr"))), "0.000")
             End If
 
             ' Fill leaves an already open connection open, so Cn_DB stays open after this method.
