@@ -232,8 +232,8 @@ Partial Public Class relclidev
             sw.Start()
 
             Dim Span As System.TimeSpan = sw.Elapsed
-            ' Milliseconds / 10 gives hundredths, so 1 h 2 min 3 s 450 ms shows as 01:02:03.45.
-            textOfTime = System.String.Format("{0:00}:{1:00}:{2:00}.{3:00}", Span.Hours, Span.Minutes, Span.Seconds, Span.Milliseconds / 10)
+            ' Milliseconds \ 10 gives hundredths, so 1 h 2 min 3 s 450 ms shows as 01:02:03.45.
+            textOfTime = System.String.Format("{0:00}:{1:00}:{2:00}.{3:00}", Span.Hours, Span.Minutes, Span.Seconds, Span.Milliseconds \ 10)
 
             Thread.Sleep(1)
 
