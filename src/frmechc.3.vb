@@ -7,6 +7,7 @@ Partial Public Class frmechc
     ''' date is invalid, focus moves to that field and nothing is loaded.
     ''' </summary>
     Sub aff1()
+        Dim DrFourn1 As SqlDataReader = Nothing
         Try
             If Not IsDate(dtd.Text) Then dtd.Focus() : Exit Sub
             If Not IsDate(dtf.Text) Then dtf.Focus() : Exit Sub
@@ -46,7 +47,7 @@ Partial Public Class frmechc
                     Cmd_DB.Parameters.AddWithValue("@dtd", dtd.Text)
                     Cmd_DB.Parameters.AddWithValue("@dtf", dtf.Text)
                     Cmd_DB.ExecuteNonQuery()
-                    Dim DrFourn1 As SqlDataReader = Cmd_DB.ExecuteReader
+                    DrFourn1 = Cmd_DB.ExecuteReader
                     ' The table is cleared only after the query has run, so a failing query leaves
                     ' the previous results in place.
                     dtFournisseur.Rows.Clear()
@@ -78,7 +79,7 @@ Partial Public Class frmechc
                         Cmd_DB.Parameters.AddWithValue("@dtd", dtd.Text)
                         Cmd_DB.Parameters.AddWithValue("@dtf", dtf.Text)
                         Cmd_DB.ExecuteNonQuery()
-                        Dim DrFourn1 As SqlDataReader = Cmd_DB.ExecuteReader
+                        DrFourn1 = Cmd_DB.ExecuteReader
                         dtFournisseur.Rows.Clear()
                         Dim DrNewFournPrin As DataRow
                         While DrFourn1.Read
@@ -105,7 +106,7 @@ Partial Public Class frmechc
                         Cmd_DB.Parameters.AddWithValue("@dtd", dtd.Text)
                         Cmd_DB.Parameters.AddWithValue("@dtf", dtf.Text)
                         Cmd_DB.ExecuteNonQuery()
-                        Dim DrFourn1 As SqlDataReader = Cmd_DB.ExecuteReader
+                        DrFourn1 = Cmd_DB.ExecuteReader
                         dtFournisseur.Rows.Clear()
                         Dim DrNewFournPrin As DataRow
                         While DrFourn1.Read
@@ -129,11 +130,11 @@ Partial Public Class frmechc
                 ' Same filter choice as with a client range, but without any client conditions on
                 ' the three sources.
                 If option6.Checked = True Then
-                    Dim Cmd_DB As New SqlCommand("select clid,nclid,typd,nbnkd,mntd,chqd,echd,tird,libd from( select year(echd) as ann, month(echd) as mois,clid,nclid,typd,tird,mntd,chqd,bnkd,nbnkd,echd,'Règlement' as libd from dcaisse inner join types on (dcaisse.typd=types.type)  where echd<=@dtf and types.ech='Oui' and verd<>'Oui'  UNION ALL select year(echd) as ann, month(echd) as mois,clid,nclid,typd,tird,mntd,chqd,bnkd,nbnkd,echd,'Contre Impayé' as libd from dcaissei inner join types on (dcaissei.typd=types.type)  where  echd>=@dtd and echd<=@dtf  and types.ech='Oui' and verd<>'Oui' UNION ALL select year(echeancier.ech) as ann, month(echeancier.ech) as mois,cli ,ncli as nclid,typ as typd,tir as trird, mnt as mntd,numchq as chqd,bnk as bnkd,nbnk as nbnkd,echeancier.ech as echd,'Ancien Echéancier' as libd from echeancier  inner join types on (echeancier.typ=types.type)  where echeancier.ech >=@dtd  and echeancier.ech<=@dtf  and types.ech='Oui' and ver <>'Oui') TAB order by echd ", Cn_DB)
+                    Dim Cmd_DB As New SqlCommand("select clid,nclid,typd,nbnkd,mntd,chqd,echd,tird,libd from( select year(echd) as ann, month(echd) as mois,clid,nclid,typd,tird,mntd,chqd,bnkd,nbnkd,echd,'Règlement' as libd from dcaisse inner join types on (dcaisse.typd=types.type)  where echd>=@dtd and echd<=@dtf and types.ech='Oui' and verd<>'Oui'  UNION ALL select year(echd) as ann, month(echd) as mois,clid,nclid,typd,tird,mntd,chqd,bnkd,nbnkd,echd,'Contre Impayé' as libd from dcaissei inner join types on (dcaissei.typd=types.type)  where  echd>=@dtd and echd<=@dtf  and types.ech='Oui' and verd<>'Oui' UNION ALL select year(echeancier.ech) as ann, month(echeancier.ech) as mois,cli ,ncli as nclid,typ as typd,tir as trird, mnt as mntd,numchq as chqd,bnk as bnkd,nbnk as nbnkd,echeancier.ech as echd,'Ancien Echéancier' as libd from echeancier  inner join types on (echeancier.typ=types.type)  where echeancier.ech >=@dtd  and echeancier.ech<=@dtf  and types.ech='Oui' and ver <>'Oui') TAB order by echd ", Cn_DB)
                     Cmd_DB.Parameters.AddWithValue("@dtd", dtd.Text)
                     Cmd_DB.Parameters.AddWithValue("@dtf", dtf.Text)
                     Cmd_DB.ExecuteNonQuery()
-                    Dim DrFourn1 As SqlDataReader = Cmd_DB.ExecuteReader
+                    DrFourn1 = Cmd_DB.ExecuteReader
                     dtFournisseur.Rows.Clear()
                     Dim DrNewFournPrin As DataRow
                     While DrFourn1.Read
@@ -157,7 +158,7 @@ Partial Public Class frmechc
                         Cmd_DB.Parameters.AddWithValue("@dtd", dtd.Text)
                         Cmd_DB.Parameters.AddWithValue("@dtf", dtf.Text)
                         Cmd_DB.ExecuteNonQuery()
-                        Dim DrFourn1 As SqlDataReader = Cmd_DB.ExecuteReader
+                        DrFourn1 = Cmd_DB.ExecuteReader
                         dtFournisseur.Rows.Clear()
                         Dim DrNewFournPrin As DataRow
                         While DrFourn1.Read
@@ -182,7 +183,7 @@ Partial Public Class frmechc
                         Cmd_DB.Parameters.AddWithValue("@dtd", dtd.Text)
                         Cmd_DB.Parameters.AddWithValue("@dtf", dtf.Text)
                         Cmd_DB.ExecuteNonQuery()
-                        Dim DrFourn1 As SqlDataReader = Cmd_DB.ExecuteReader
+                        DrFourn1 = Cmd_DB.ExecuteReader
                         dtFournisseur.Rows.Clear()
                         Dim DrNewFournPrin As DataRow
                         While DrFourn1.Read
@@ -210,6 +211,7 @@ Partial Public Class frmechc
             ' CancelAsync only requests cancellation, and the worker stops only if its own code
             ' checks for it. Err.Description shows the message of the exception just caught.
             BackgroundWorker1.CancelAsync()
+            If DrFourn1 IsNot Nothing AndAlso Not DrFourn1.IsClosed Then DrFourn1.Close()
             MsgBox(Err.Description)
         End Try
     End Sub
