@@ -18,6 +18,7 @@ Partial Public Class listartdev
 
 
         ' Takes the Code column of the first selected row.
+        If gvFournisseur.GetSelectedRows().Length = 0 Then Exit Sub
         cod_asu = gvFournisseur.GetRowCellValue(gvFournisseur.GetSelectedRows(0), "Code")
 
         If cod_asu <> "" Then
