@@ -114,6 +114,18 @@ Public Class CatalogueTests
         f.Close()
     End Sub
 
+    ' A double-click on the grid that a search left empty changes nothing.
+    <Fact>
+    Public Sub DoubleClickOnAnEmptySearchResultDoesNothing()
+        Dim f = Open("C009")
+        f.txtr.Text = "zzz"
+        Fire(f.txtr, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Assert.Equal("", Col(f.gvFournisseur, "Code"))
+        Fire(f.gcFournisseur, "OnDoubleClick")
+        Assert.False(f.GroupBox1.Visible)
+        f.Close()
+    End Sub
+
     ' PF200 has no picture: the enlarged view gets no broken bitmap and the catalogue stays usable.
     <Fact>
     Public Sub PictureDoubleClickWithoutAPictureLeavesTheCatalogueUsable()

@@ -81,8 +81,8 @@ Public Class NewArrivalTests
     Public Sub ListsTheNewArrivalsAndMarksInvoiceLines()
         selectFunc("t", "insert into dfactureetrg (frmdf) values (NULL)", Cn_DB)
         Dim f = Open("C001")
-        Assert.Equal("True AM700 Eclairage Ampoule H7 12V 5.000 4.000 DOS-2026-01|True DF310 Freinage Disque de frein plein 40.000 0.000 DOS-2026-02|False FG520 Filtration Filtre à gasoil 20.000 0.000 DOS-2026-02|False PH710 Eclairage Phare avant gauche 200.000 0.000 DOS-2026-01",
-                     Grid(f.gvFournisseur, " ", "Code", "Famille", "Désignation", "Prix.Hors TVA", "Prix.Spécial", "Dossier"))
+        Assert.Equal("True AM700 Eclairage Ampoule H7 12V 5.000 4.000 DOS-2026-01 Disp|True DF310 Freinage Disque de frein plein 40.000 0.000 DOS-2026-02 N.D|False FG520 Filtration Filtre à gasoil 20.000 0.000 DOS-2026-02 Disp|False PH710 Eclairage Phare avant gauche 200.000 0.000 DOS-2026-01 Disp",
+                     Grid(f.gvFournisseur, " ", "Code", "Famille", "Désignation", "Prix.Hors TVA", "Prix.Spécial", "Dossier", "Disponibilite"))
         Assert.Equal("", Flat("select * from dfactureetrg where frmdf is null"))
         f.Button1.PerformClick()
         Assert.False(f.Visible)
@@ -102,6 +102,8 @@ Public Class NewArrivalTests
         t.Text = text
         Fire(t, "KeyUp", New KeyEventArgs(Keys.Enter))
         Assert.Equal(found, Grid(f.gvFournisseur, " ", "Code"))
+        ' A double-click on an empty result changes nothing.
+        If found = "" Then Fire(f.gcFournisseur.Controls(0), "DoubleClick", EventArgs.Empty)
         f.Close()
     End Sub
 
