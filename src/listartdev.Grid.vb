@@ -157,6 +157,7 @@ Partial Public Class listartdev
             dr.Close()
 
             cmd.Dispose()
+            Conn.Close()
 
 
         Catch ex As Exception
@@ -258,8 +259,10 @@ Partial Public Class listartdev
             dr.Close()
 
             cmd.Dispose()
+            Conn.Close()
 
         Catch ex As Exception
+            SplashScreenManager.CloseForm(False)
 
             MsgBox(Err.Description)
 
@@ -478,6 +481,7 @@ Partial Public Class listartdev
 
         dr.Close()
         cmd.Dispose()
+        Conn.Close()
 
 
         Dim stream1 As New IO.MemoryStream
@@ -506,6 +510,7 @@ Partial Public Class listartdev
             PictureBox1.Image = img
             PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
         End If
+        Conni.Close()
 
 
     End Sub
@@ -569,6 +574,7 @@ Partial Public Class listartdev
 
         dr.Close()
         cmd.Dispose()
+        Conn.Close()
 
 
         Dim stream1 As New IO.MemoryStream
@@ -593,6 +599,7 @@ Partial Public Class listartdev
             PictureBox1.Image = img
             PictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
         End If
+        Conni.Close()
 
 
     End Sub

@@ -232,6 +232,7 @@ Partial Public Class listartdev
                 End If
 
             End If
+            cn.Close()
 
             ' This single CloseForm also covers the second ShowForm call inside the branch.
             DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
@@ -344,10 +345,12 @@ Partial Public Class listartdev
                 DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
                 dro.Close()
                 cmdo.Dispose()
+                cn.Close()
             Else
                 Exit Sub
             End If
         Catch ex As Exception
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             MsgBox(Err.Description)
 
         End Try
@@ -431,10 +434,12 @@ Partial Public Class listartdev
                 DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
                 dro.Close()
                 cmdo.Dispose()
+                cn.Close()
             Else
                 Exit Sub
             End If
         Catch ex As Exception
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
             MsgBox(Err.Description)
 
         End Try
