@@ -98,6 +98,7 @@ Public Class frmlistcmdC
         DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
         dr.Close()
         cmd.Dispose()
+        cn.Close()
     End Sub
 
 
@@ -194,6 +195,7 @@ Public Class frmlistcmdC
             End While
             dr.Close()
             cmd.Dispose()
+            cn.Close()
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try
@@ -239,6 +241,7 @@ Public Class frmlistcmdC
             End While
             dr.Close()
             cmd.Dispose()
+            cn.Close()
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try
@@ -284,6 +287,7 @@ Public Class frmlistcmdC
             End While
             dr.Close()
             cmd.Dispose()
+            cn.Close()
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try

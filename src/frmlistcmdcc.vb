@@ -123,6 +123,7 @@ Public Class frmlistcmdcc
         SplashScreenManager.CloseForm(False)
         Lectcrs.Close()
         comm.Dispose()
+        con.Close()
     End Sub
     ''' <summary>
     ''' This confirms the cart. It allocates the next order number, writes the header and one line
@@ -523,6 +524,7 @@ Public Class frmlistcmdcc
             End While
             Lectcrs.Close()
             comm.Dispose()
+            con.Close()
         Catch ex As Exception
             MsgBox(Err.Description)
         End Try
