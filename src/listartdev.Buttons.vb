@@ -42,6 +42,7 @@ Partial Public Class listartdev
     End Sub
 
     Private Sub gvgrid_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles gvgrid.DoubleClick
+        If gvgrid.GetSelectedRows().Length = 0 Then Exit Sub
         Dim dtarticle As DataTable
         Dim t13, t14, t As String
         Dim tq, tq1 As Double

@@ -59,6 +59,7 @@ Partial Public Class listartdevc
     End Sub
 
     Private Sub gvgrid_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles gvgrid.DoubleClick
+        If gvgrid.GetSelectedRows().Length = 0 Then Exit Sub
         ' Only a double-click on the first column selects an article.
         If gvgrid.FocusedColumn.AbsoluteIndex = 0 Then
             Dim Da As DataTable = New DataTable

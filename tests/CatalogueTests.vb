@@ -114,14 +114,16 @@ Public Class CatalogueTests
         f.Close()
     End Sub
 
-    ' A double-click on the grid that a search left empty changes nothing.
+    ' A double-click on the grid that a search left empty, or on the empty equivalents, changes nothing.
     <Fact>
-    Public Sub DoubleClickOnAnEmptySearchResultDoesNothing()
+    Public Sub DoubleClicksOnEmptyGridsDoNothing()
         Dim f = Open("C009")
         f.txtr.Text = "zzz"
         Fire(f.txtr, "OnKeyUp", New KeyEventArgs(Keys.Enter))
         Assert.Equal("", Col(f.gvFournisseur, "Code"))
         Fire(f.gcFournisseur, "OnDoubleClick")
+        Assert.Equal("", Col(f.gvgrid, "Code"))
+        Fire(f.gcgrid, "OnDoubleClick")
         Assert.False(f.GroupBox1.Visible)
         f.Close()
     End Sub
