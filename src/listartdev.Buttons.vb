@@ -53,7 +53,6 @@ Partial Public Class listartdev
             tq = 0
             t = ""
 
-            qted.Text = 0
             t = gvgrid.GetRowCellValue(gvgrid.GetSelectedRows(0), "Code")
             If t <> "" Then
                 dtarticle = selectFunc("articles", "select * from articles where cod='" & t.Replace("'", "''") & "'", Cn_DB)
@@ -64,6 +63,7 @@ Partial Public Class listartdev
                         MsgBox("Stock Non Disponible")
                         Exit Sub
                     End If
+                    qted.Text = 0
                     If Not (dtarticle.Rows(0)("cod") Is DBNull.Value) Then
                         artdf.Text = (dtarticle.Rows(0)("cod"))
                     End If

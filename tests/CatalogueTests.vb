@@ -174,11 +174,12 @@ Public Class CatalogueTests
         Assert.Equal(15D, CDec(Q("select qtedf from dcmdeclipp where numdf=" & n & " and artdf='PF100'")(0)))
         h = Q("select htvaf, remise, bashtva, tvaf, ttcf from cmdeclipp where numf=" & n)
         Assert.Equal("1255.500|94.500|1350.000|238.545|1494.645", Row(h))
-        ' An equivalent out of stock is refused; ANNULER clears the panel.
+        ' An equivalent out of stock is refused and leaves the panel as it was; ANNULER clears it.
         f.gvFournisseur.FocusedRowHandle = 0
         Fire(f.gcFournisseur, "OnClick")
         f.gvgrid.FocusedRowHandle = 0
         Assert.Equal({"Stock Non Disponible"}, StandIn.Messages(Sub() Fire(f.gcgrid, "OnDoubleClick")))
+        Assert.Equal("DF300 10", f.artdf.Text & " " & f.qted.Text)
         Fire(f.gcFournisseur, "OnDoubleClick")
         Assert.Equal("DF300 0", f.artdf.Text & " " & f.qted.Text)
         f.Button3.PerformClick()
