@@ -152,6 +152,7 @@ Partial Public Class frmechc
             ob.Show()
             Call SplashScreenManager.CloseForm()
         Catch ex As Exception
+            SplashScreenManager.CloseForm(False)
             MsgBox(Err.Description)
             Exit Sub
         End Try
