@@ -461,8 +461,8 @@ Partial Public Class listartdev
             drow(1) = dr.GetValue(1)
 
             ' The stock sum is uncast here, so a fractional stock is rounded to Integer before the
-            ' Disp test.
-            i = dr.GetValue(2)
+            ' Disp test. A NULL stock sum counts as 0.
+            i = If(IsDBNull(dr.GetValue(2)), 0, dr.GetValue(2))
             drow(2) = "N.D"
             If i > 0.0 Then
                 drow(2) = "Disp"
@@ -557,7 +557,7 @@ Partial Public Class listartdev
             drow(0) = dr.GetValue(0)
             drow(1) = dr.GetValue(1)
 
-            i = dr.GetValue(2)
+            i = If(IsDBNull(dr.GetValue(2)), 0, dr.GetValue(2))
 
             If i > 0.0 Then
                 drow(2) = "Disp"
