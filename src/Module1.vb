@@ -593,7 +593,7 @@ L0:
             Using smtp As SmtpClient = New SmtpClient()
                 smtp.Host = ConfigurationManager.AppSettings("smtpHost")
                 smtp.Port = ConfigurationManager.AppSettings("smtpPort")
-                smtp.Credentials = New System.Net.NetworkCredential(nom, "YOUR_SMTP_PASSWORD")
+                smtp.Credentials = New System.Net.NetworkCredential(nom, ConfigurationManager.AppSettings("smtpPassword"))
                 smtp.EnableSsl = ConfigurationManager.AppSettings("smtpSsl")
                 Await Task.Run(Sub() smtp.Send(mail))
             End Using
