@@ -53,52 +53,58 @@ Public Class frmlistcmdC
         initgrid()
         dtfournisseur.Rows.Clear()
         Dim cn As New SqlClient.SqlConnection(base1)
-        Dim req As String
-        Dim cmd As SqlCommand
-        Dim dr As SqlDataReader
-        cn.Open()
-        Dim ut As String
-        ' Only this load query restricts on utlc; the radio-button reloads filter on the customer
-        ' alone.
-        ut = "60"
-        ' Column order here must match the table built in initgrid, because rows are copied by
-        ' index. The date comes back as dd/mm/yyyy text (style 103), so the grid sorts it as text;
-        ' newest-first order comes only from the server's ORDER BY. Quantities are rounded to
-        ' whole numbers and prices kept to three decimals, e.g. 12.5 shows as 12.500.
-        req = "SELECT dcmdeclip.artdf,dcmdeclip.libdf,dcmdeclip.numdf,convert(varchar,dcmdeclip.datdf,103),cast (dcmdeclip.qtedf as numeric (10,0)),cast (dcmdeclip.prxhtvdf as numeric (10,3)),cmdeclip.flgtrf,cmdeclip.numfact,cmdeclip.ctrl,cmdeclip.chrg,' ' from dcmdeclip inner join cmdeclip on (dcmdeclip.numdf=cmdeclip.numf) where (dcmdeclip.clidf=@clif) and (cmdeclip.utlc=@ut) order by datdf desc"
-        cmd = New SqlCommand(req, cn)
-        ' clif must already hold the customer code when the form loads; an unmatched code just
-        ' leaves the grid empty.
-        cmd.Parameters.AddWithValue("@clif", clif.Text)
-        cmd.Parameters.AddWithValue("@ut", ut)
+        Try
+            Dim req As String
+            Dim cmd As SqlCommand
+            Dim dr As SqlDataReader
+            cn.Open()
+            Dim ut As String
+            ' Only this load query restricts on utlc; the radio-button reloads filter on the customer
+            ' alone.
+            ut = "60"
+            ' Column order here must match the table built in initgrid, because rows are copied by
+            ' index. The date comes back as dd/mm/yyyy text (style 103), so the grid sorts it as text;
+            ' newest-first order comes only from the server's ORDER BY. Quantities are rounded to
+            ' whole numbers and prices kept to three decimals, e.g. 12.5 shows as 12.500.
+            req = "SELECT dcmdeclip.artdf,dcmdeclip.libdf,dcmdeclip.numdf,convert(varchar,dcmdeclip.datdf,103),cast (dcmdeclip.qtedf as numeric (10,0)),cast (dcmdeclip.prxhtvdf as numeric (10,3)),cmdeclip.flgtrf,cmdeclip.numfact,cmdeclip.ctrl,cmdeclip.chrg,' ' from dcmdeclip inner join cmdeclip on (dcmdeclip.numdf=cmdeclip.numf) where (dcmdeclip.clidf=@clif) and (cmdeclip.utlc=@ut) order by datdf desc"
+            cmd = New SqlCommand(req, cn)
+            ' clif must already hold the customer code when the form loads; an unmatched code just
+            ' leaves the grid empty.
+            cmd.Parameters.AddWithValue("@clif", clif.Text)
+            cmd.Parameters.AddWithValue("@ut", ut)
 
-        cmd.ExecuteNonQuery()
-        dr = cmd.ExecuteReader()
-        Dim z As DataRow
-        dtfournisseur.Rows.Clear()
+            cmd.ExecuteNonQuery()
+            dr = cmd.ExecuteReader()
+            Dim z As DataRow
+            dtfournisseur.Rows.Clear()
 
-        While dr.Read
-            z = dtfournisseur.NewRow
+            While dr.Read
+                z = dtfournisseur.NewRow
 
-            z(0) = dr.GetValue(0)
+                z(0) = dr.GetValue(0)
 
-            z(1) = dr.GetValue(1)
-            z(2) = dr.GetValue(2)
-            z(3) = dr.GetValue(3)
-            z(4) = dr.GetValue(4)
-            z(5) = dr.GetValue(5)
-            z(6) = dr.GetValue(6)
-            z(7) = dr.GetValue(7)
-            z(8) = dr.GetValue(8)
-            z(9) = dr.GetValue(9)
-            z(10) = dr.GetValue(10)
-            dtfournisseur.Rows.Add(z)
+                z(1) = dr.GetValue(1)
+                z(2) = dr.GetValue(2)
+                z(3) = dr.GetValue(3)
+                z(4) = dr.GetValue(4)
+                z(5) = dr.GetValue(5)
+                z(6) = dr.GetValue(6)
+                z(7) = dr.GetValue(7)
+                z(8) = dr.GetValue(8)
+                z(9) = dr.GetValue(9)
+                z(10) = dr.GetValue(10)
+                dtfournisseur.Rows.Add(z)
 
-        End While
-        DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
-        dr.Close()
-        cmd.Dispose()
-        cn.Close()
+            End While
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
+            dr.Close()
+            cmd.Dispose()
+            cn.Close()
+        Catch ex As Exception
+            DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm(False)
+            cn.Close()
+            MsgBox(Err.Description)
+        End Try
     End Sub
 
 
