@@ -157,6 +157,7 @@ Partial Public Class listartdev
             xxf.Text = "2"
 
             '###########################################################################################
+            fam.Text = ""
             dt2 = selectFunc("articles", "select * from articles where cod='" & Replace(artdf.Text, "'", "''") & "'", Cn_DB)
             If dt2.Rows.Count <> 0 Then
                 If dt2.Rows(0)("fam") IsNot System.DBNull.Value Then
@@ -203,7 +204,7 @@ Partial Public Class listartdev
                 remc = 0
                 dt2 = selectFunc("client", "select * from client where codecli='" & Replace(clif.Text, "'", "''") & "'", Cn_DB)
                 If dt2.Rows.Count <> 0 Then
-                    InsertFunc("ser,numf,datf,clif,nclif,uni,flgf,frmf,datc,utlc,vend,nvend,magf,nmagf,remc,utlf,adrclif,devclif,coursf,reglf,rstf,numfact", "cmdeclipp", "'" & RGLf & "'," & NUMF & ",'" & CDate(ddat.Text).ToString("yyyyMMdd") & "','" & Replace(clif.Text, "'", "''") & "','" & Replace(dt2.Rows(0)("libcli"), "'", "''") & "','" & ref & "','" & RGLC & "','" & onf & "','" & CDate(ddat.Text).ToString("yyyyMMdd") & "','" & utlc & "','" & utlc & "','" & mcmpa & "','" & devclifR & "','" & Replace(magf1, "'", "''") & "'," & Replace(remc, ",", ".") & ",'" & utlc & "','" & Replace(dt2.Rows(0)("adrcli"), "'", "''") & "','" & docf & "',1,0,0,0", Cn_DB)
+                    InsertFunc("ser,numf,datf,clif,nclif,uni,flgf,frmf,datc,utlc,vend,nvend,magf,nmagf,remc,utlf,adrclif,devclif,coursf,reglf,rstf,numfact", "cmdeclipp", "'" & RGLf & "'," & NUMF & ",'" & CDate(ddat.Text).ToString("yyyyMMdd") & "','" & Replace(clif.Text, "'", "''") & "','" & Replace(dt2.Rows(0)("libcli"), "'", "''") & "','" & ref & "','" & RGLC & "','" & onf & "','" & CDate(ddat.Text).ToString("yyyyMMdd") & "','" & utlc & "','" & utlc & "','" & mcmpa & "','" & devclifR & "','" & Replace(magf1, "'", "''") & "'," & Replace(remc, ",", ".") & ",'" & utlc & "','" & Replace(dt2.Rows(0)("adrcli") & "", "'", "''") & "','" & docf & "',1,0,0,0", Cn_DB)
                     xxf.Text = "5"
                     UpdateFunc("htvaf=0,tvaf=0,timf=0,ttcf=0,remise=0,remexp=0,remexpm=0", "cmdeclipp", "ser='" & RGLf & "' and numf=" & NUMF & "", Cn_DB)
                     If dt2.Rows(0)("tvacli") IsNot System.DBNull.Value Then
@@ -438,7 +439,7 @@ Partial Public Class listartdev
                     If dt2.Rows(0)("remcli") IsNot System.DBNull.Value Then
                         remise = remise + CDbl(dt2.Rows(0)("remcli"))
                     End If
-                    InsertFunc("ser,numf,datf,clif,nclif,uni,flgf,frmf,datc,utlc,vend,nvend,magf,nmagf,remc,utlf,adrclif,devclif,coursf,reglf,rstf,numfact", "cmdeclipp", "'" & RGLf & "'," & NUMF & ",'" & Replace(ddat.Text, "'", "''") & "','" & Replace(clif.Text, "'", "''") & "','" & Replace(dt2.Rows(0)("libcli"), "'", "''") & "','" & ref & "','" & RGLC & "','" & onf & "','" & Replace(ddat.Text, "'", "''") & "','" & utlc & "','" & utlc & "','" & mcmpa & "','" & devclifR & "','" & Replace(magf1, "'", "''") & "'," & Replace(remexcm, ",", ".") & ",'" & utlc & "','" & Replace(dt2.Rows(0)("adrcli"), "'", "''") & "','" & docf & "',1,0,0,0", Cn_DB)
+                    InsertFunc("ser,numf,datf,clif,nclif,uni,flgf,frmf,datc,utlc,vend,nvend,magf,nmagf,remc,utlf,adrclif,devclif,coursf,reglf,rstf,numfact", "cmdeclipp", "'" & RGLf & "'," & NUMF & ",'" & Replace(ddat.Text, "'", "''") & "','" & Replace(clif.Text, "'", "''") & "','" & Replace(dt2.Rows(0)("libcli"), "'", "''") & "','" & ref & "','" & RGLC & "','" & onf & "','" & Replace(ddat.Text, "'", "''") & "','" & utlc & "','" & utlc & "','" & mcmpa & "','" & devclifR & "','" & Replace(magf1, "'", "''") & "'," & Replace(remexcm, ",", ".") & ",'" & utlc & "','" & Replace(dt2.Rows(0)("adrcli") & "", "'", "''") & "','" & docf & "',1,0,0,0", Cn_DB)
                     UpdateFunc("htvaf=0,tvaf=0,timf=0,ttcf=0,remise=0,remexp=0,remexpm=0", "cmdeclipp", "ser='" & RGLf & "' and numf=" & NUMF & "", Cn_DB)
                     If dt2.Rows(0)("tvacli") IsNot System.DBNull.Value Then
                         UpdateFunc("codtvaf='" & Replace(dt2.Rows(0)("tvacli"), "'", "''") & "'", "cmdeclipp", "ser='" & RGLf & "' and numf=" & NUMF & "", Cn_DB)

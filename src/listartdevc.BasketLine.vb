@@ -105,6 +105,7 @@ Partial Public Class listartdevc
             Next
             np = "61"
             remexp = 0
+            fam.Text = ""
             y1 = selectFunc("articles", "select * from articles where cod='" & Replace(artdf.Text, "'", "''") & "'", Cn_DB)
             If y1.Rows.Count <> 0 Then
                 If y1.Rows(0).Item("fam") IsNot DBNull.Value Then
@@ -139,7 +140,7 @@ Partial Public Class listartdevc
                 y1 = selectFunc("client", "select * from client where codecli='" & Replace(clif.Text, "'", "''") & "'", Cn_DB)
                 If y1.Rows.Count <> 0 Then
 
-                    InsertFunc("ser,numf,datf,clif,nclif,uni,flgf,frmf,datc,utlc,vend,nvend,magf,nmagf,remc,utlf,adrclif,devclif,coursf,reglf,rstf,numfact,achi", "cmdeclipp", "'" & astuce & "'," & numf & ",'" & Now.Date & "','" & Replace(clif.Text, "'", "''") & "','" & Replace(y1.Rows(0).Item("libcli"), "'", "''") & "','" & poids & "','" & frmf & "','" & flgf & "','" & Now.Date & "','" & np & "','" & np & "','" & ser & "','" & entrepot & "','" & Replace(mp, "'", "''") & "'," & Replace(firmin, ",", ".") & ",'" & np & "','" & Replace(y1.Rows(0).Item("adrcli"), "'", "''") & "','" & tp & "',1,0,0,0,'" & Replace(achi.Text, "'", "''") & "'", Cn_DB)
+                    InsertFunc("ser,numf,datf,clif,nclif,uni,flgf,frmf,datc,utlc,vend,nvend,magf,nmagf,remc,utlf,adrclif,devclif,coursf,reglf,rstf,numfact,achi", "cmdeclipp", "'" & astuce & "'," & numf & ",'" & Now.Date & "','" & Replace(clif.Text, "'", "''") & "','" & Replace(y1.Rows(0).Item("libcli"), "'", "''") & "','" & poids & "','" & frmf & "','" & flgf & "','" & Now.Date & "','" & np & "','" & np & "','" & ser & "','" & entrepot & "','" & Replace(mp, "'", "''") & "'," & Replace(firmin, ",", ".") & ",'" & np & "','" & Replace(y1.Rows(0).Item("adrcli") & "", "'", "''") & "','" & tp & "',1,0,0,0,'" & Replace(achi.Text, "'", "''") & "'", Cn_DB)
                     UpdateFunc("htvaf=0,tvaf=0,timf=0,ttcf=0,remise=0,remexp=0,remexpm=0", "cmdeclipp", "ser='" & astuce & "' and numf=" & numf & "", Cn_DB)
                     If y1.Rows(0).Item("tvacli") IsNot DBNull.Value Then
                         UpdateFunc("codtvaf='" & y1.Rows(0).Item("tvacli") & "'", "cmdeclipp", "ser='" & astuce & "' and numf=" & numf & "", Cn_DB)

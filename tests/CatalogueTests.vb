@@ -206,4 +206,22 @@ Public Class CatalogueTests
         Assert.Equal({price, pct, price * qty * (100 - pct) / 100}, l.ItemArray.Select(Function(x) CDec(x)).ToArray())
         f.Close()
     End Sub
+
+    ' C011 has no address and a FIL discount of 3: FH500 starts its basket, and XT800, which has
+    ' no family, takes only the customer's 1, not FH500's family discount.
+    <Fact>
+    Public Sub BasketOfACustomerWithoutAnAddressAndAnArticleWithoutAFamily()
+        Dim f = Open("C011")
+        For Each cod In {"FH500", "XT800"}
+            f.txtr.Text = cod
+            Fire(f.txtr, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+            f.gvFournisseur.FocusedRowHandle = 0
+            Fire(f.gcFournisseur, "OnDoubleClick")
+            f.qtedf.Text = "1"
+            Assert.Empty(StandIn.Messages(Sub() f.Button4.PerformClick()))
+        Next
+        Dim remdf = Function(cod As String) CDec(Q("select d.remdf from dcmdeclipp d inner join cmdeclipp c on d.numdf=c.numf where c.clif='C011' and c.numfact=0 and d.artdf='" & cod & "'")(0))
+        Assert.Equal({4D, 1D}, {remdf("FH500"), remdf("XT800")})
+        f.Close()
+    End Sub
 End Class

@@ -140,8 +140,9 @@ Public Class NewArrivalTests
         Raise(gv, 1, Row(gv, "Code", "AM700"))
         Assert.True(f.GroupBox1.Visible)
         Assert.Equal("DOS-2026-01", f.achi.Text)
+        ' C062 has no address: its first line still starts the basket.
         f.qtedf.Text = "3"
-        f.Button4.PerformClick()
+        Assert.Empty(StandIn.Messages(Sub() f.Button4.PerformClick()))
         Raise(gv, 1, Row(gv, "Code", "AM700"))
         Assert.Equal("3", f.qted.Text)
         f.qtedf.Text = "2"

@@ -16,7 +16,8 @@ INSERT INTO dbo.articles (cod, codefour, nfam, fam, libf, tva, pvhtva, pvttc, pr
  ('FG520', 'FLT-0520', 'Filtration', 'FIL', 'Filtre à gasoil', 19, 20.000, 23.800, 0, 0, 15, 0, 12.000, 0.400, 'PCE', 'Oui', 'B-03'),
  ('AM700', 'LMP-H7', 'Eclairage', 'ECL', 'Ampoule H7 12V', 19, 5.000, 5.950, 4.000, 50, 200, 0, 2.000, 0.050, 'PCE', 'Oui', 'C-01'),
  ('PH710', 'LMP-PH1', 'Eclairage', 'ECL', 'Phare avant gauche', 19, 200.000, 238.000, 0, 0, 3, 1, 120.000, 2.500, 'PCE', 'Oui', 'C-02'),
- ('JT900', 'OLD-0900', 'Archives', 'ARC', 'Joint de culasse ancien', 19, 30.000, 35.700, 0, 0, 5, 0, 18.000, 0.500, 'PCE', 'Oui', 'Z-01');
+ ('JT900', 'OLD-0900', 'Archives', 'ARC', 'Joint de culasse ancien', 19, 30.000, 35.700, 0, 0, 5, 0, 18.000, 0.500, 'PCE', 'Oui', 'Z-01'),
+ ('XT800', 'JNT-0800', NULL, NULL, 'Joint torique', 19, 8.000, 9.520, 0, 0, 30, 0, 5.000, 0.100, 'PCE', 'Oui', 'D-01');
 INSERT INTO dbo.articlesb2b (artn, achi) VALUES ('AM700', 'DOS-2026-01'), ('PH710', 'DOS-2026-01'), ('FG520', 'DOS-2026-02'), ('DF310', 'DOS-2026-02');
 INSERT INTO dbo.artimag (cod, img) VALUES ('PF100', 0x01), ('PF200', NULL), ('DF300', 0x01), ('DF310', 0x01), ('FH500', 0x01), ('AM700', 0x01);
 INSERT INTO dbo.arteq (code, codee) VALUES ('PF100', 'PF200'), ('PF200', 'PF100'), ('DF300', 'DF310'), ('DF310', 'DF300'), ('FG520', 'FH500');
@@ -82,9 +83,10 @@ INSERT INTO dbo.echeancier (cli, ncli, typ, tir, mnt, numchq, bnk, nbnk, ech, ve
  ('C001', 'Garage Dupont et Fils', 'CHQ', 'Jean Dupont', 40.000, '1234500', 'BDM', 'Banque du Midi', '2026-07-15', 'Non');
 INSERT INTO dbo.caisseglo (clif, num, datr, ret) VALUES ('C001', 7, '2026-04-30', 5.000);
 INSERT INTO dbo.anciensld (client, indic, dat, lib, mnt) VALUES ('C001', 1, '2025-12-31', '2025', 500.000), ('C002', 2, '2025-12-31', '2025', 100.000);
--- Catalogue tests' own customers (C009 adds a new basket; C010 checks the price and discount rules).
-INSERT INTO dbo.client (codecli, libcli, adrcli, remcli, tvacli) VALUES ('C009', 'Garage Essai Neuf', '9 rue du Test, Villeneuve', 2.000, '0000009A/M/000'), ('C010', 'Garage Essai Dix', '10 rue du Test, Villeneuve', 1.000, '0000010A/M/000');
-INSERT INTO dbo.fremise (clirem, famrem, remise) VALUES ('C009', 'FRE', 4.000), ('C010', 'FRE', 3.000);
+-- Catalogue tests' own customers (C009 adds a new basket; C010 checks the price and discount rules;
+-- C011, without an address, starts a basket with a family article, then adds XT800, which has no family).
+INSERT INTO dbo.client (codecli, libcli, adrcli, remcli, tvacli) VALUES ('C009', 'Garage Essai Neuf', '9 rue du Test, Villeneuve', 2.000, '0000009A/M/000'), ('C010', 'Garage Essai Dix', '10 rue du Test, Villeneuve', 1.000, '0000010A/M/000'), ('C011', 'Garage Essai Onze', NULL, 1.000, '0000011A/M/000');
+INSERT INTO dbo.fremise (clirem, famrem, remise) VALUES ('C009', 'FRE', 4.000), ('C010', 'FRE', 3.000), ('C011', 'FIL', 3.000);
 INSERT INTO dbo.fremiseart (clirem, artrem, remise) VALUES ('C009', 'PF100', 1.000), ('C010', 'DF300', 2.000);
 -- Baskets of C050 (edited and emptied by the basket test) and C051 (confirmed by the confirmation test).
 INSERT INTO dbo.client (codecli, libcli, adm, pswd, psswdc, telcli, adrcli, prscli, remcli, tvacli) VALUES
@@ -100,11 +102,11 @@ INSERT INTO dbo.dcmdeclipp (ser, numdf, inddf, magdf, artdf, libdf, clidf, datdf
  ('A', 50, 2, '001', 'AM700', 'Ampoule H7 12V', 'C050', '2026-06-10', 'PCE', 'UV', '60', 'CP', 0, 19, 10, 0, 5.000, 5.950, 2.000, 0.050, 0, 50.000, 5.950, 5.000, 1, 1, 1),
  ('A', 51, 1, '001', 'PF100', 'Plaquettes de frein avant', 'C051', '2026-06-11', 'PCE', 'UV', '60', 'CP', 0, 19, 12, 0, 100.000, 119.000, 60.000, 1.200, 7, 1116.000, 119.000, 100.000, 1, 1, 1),
  ('A', 51, 2, '001', 'FA510', 'Filtre à air', 'C051', '2026-06-11', 'PCE', 'UV', '60', 'CP', 0, 7, 4, 0, 5.000, 5.350, 3.000, 0.200, 1, 19.800, 5.350, 5.000, 1, 1, 1);
--- New-arrival (utlc 61) data of the new-arrival tests: C060's basket is edited, C061's confirmed, C062 fills a new one.
+-- New-arrival (utlc 61) data of the new-arrival tests: C060's basket is edited, C061's confirmed, C062 (no address) fills a new one.
 INSERT INTO dbo.client (codecli, libcli, adm, pswd, psswdc, telcli, adrcli, prscli, remcli, tvacli) VALUES
  ('C060', 'Garage Arrivage', NULL, NULL, NULL, '71 000 060', '60 rue du Test, Villeneuve', 'Paul Arrivage', 0.000, '0000060A/M/000'),
  ('C061', 'Auto Nouveautés', NULL, NULL, NULL, '71 000 061', '61 rue du Test, Villeneuve', 'Luc Nouveau', 1.000, '0000061A/M/000'),
- ('C062', 'Pneus du Test', NULL, NULL, NULL, '71 000 062', '62 rue du Test, Villeneuve', 'Eve Panier', 2.000, '0000062A/M/000');
+ ('C062', 'Pneus du Test', NULL, NULL, NULL, '71 000 062', NULL, 'Eve Panier', 2.000, '0000062A/M/000');
 INSERT INTO dbo.fremise (clirem, famrem, remise) VALUES ('C060', 'FIL', 3.000), ('C061', 'ECL', 2.000);
 INSERT INTO dbo.arteq (code, codee) VALUES ('PH710', 'DF310');
 INSERT INTO dbo.cmdeclipp (ser, numf, datf, datc, clif, nclif, uni, flgf, frmf, utlc, utlf, vend, nvend, magf, nmagf, devclif, remc, coursf, reglf, rstf, numfact, transfere, achi) VALUES
