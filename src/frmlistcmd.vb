@@ -85,7 +85,7 @@ Public Class frmlistcmd
                 ' Example: price 10, remdf 5, qtedf 3 gives 9.5 × 3 = 28.5, and at tvadf 19 the
                 ' VAT is 5.415.
                 pxht = pxht - pxht * tva / 100
-                pxht = pxht * CDbl(dtdcmde.Rows(f).Item("qtedf"))
+                pxht = pxht * CDbl(If(IsDBNull(dtdcmde.Rows(f).Item("qtedf")), 0, dtdcmde.Rows(f).Item("qtedf")))
                 ' The running total is rounded to three decimals after every line, so the footer
                 ' can differ slightly from a single unrounded sum.
                 thtva.Text = Format(thtva.Text + pxht, "0.000")
@@ -271,9 +271,9 @@ Public Class frmlistcmd
             For ii As Integer = 0 To dt.Rows.Count - 1
 
 
-                ' Zero-quantity lines are skipped before inddf is incremented, so the order's line
-                ' indexes stay consecutive from 1.
-                If CDbl(dt.Rows(ii).Item("qtedf")) = 0 Then
+                ' Zero-quantity lines, and lines without a quantity, are skipped before inddf is
+                ' incremented, so the order's line indexes stay consecutive from 1.
+                If CDbl(If(IsDBNull(dt.Rows(ii).Item("qtedf")), 0, dt.Rows(ii).Item("qtedf"))) = 0 Then
                     Continue For
                 End If
                 inddf = inddf + 1
@@ -514,7 +514,7 @@ Public Class frmlistcmd
                     End If
 
                     pxht = pxht - pxht * tva / 100
-                    pxht = pxht * CDbl(dtp.Rows(ii).Item("qtedf"))
+                    pxht = pxht * CDbl(If(IsDBNull(dtp.Rows(ii).Item("qtedf")), 0, dtp.Rows(ii).Item("qtedf")))
                     thtva.Text = Format(thtva.Text + pxht, "0.000")
                     tva = pxht * CDbl(dtp.Rows(ii).Item("tvadf")) / 100
                     remglob = Format(remglob + tva, "0.000")
@@ -603,7 +603,7 @@ Public Class frmlistcmd
                     End If
 
                     pxht = pxht - pxht * tva / 100
-                    pxht = pxht * CDbl(frm.Rows(ii).Item("qtedf"))
+                    pxht = pxht * CDbl(If(IsDBNull(frm.Rows(ii).Item("qtedf")), 0, frm.Rows(ii).Item("qtedf")))
                     thtva.Text = Format(thtva.Text + pxht, "0.000")
                     tva = pxht * CDbl(frm.Rows(ii).Item("tvadf")) / 100
                     remglob = Format(remglob + tva, "0.000")

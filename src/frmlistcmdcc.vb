@@ -83,7 +83,7 @@ Public Class frmlistcmdcc
                 ' For example, price 10.000 with 5 % off gives 9.500, and 3 units give 28.500
                 ' excluding VAT. At 19 % VAT, [rem] then holds 5.415.
                 prf = prf - prf * [rem] / 100
-                prf = prf * CDbl(dtblcmclip.Rows(k)("qtedf"))
+                prf = prf * CDbl(If(IsDBNull(dtblcmclip.Rows(k)("qtedf")), 0, dtblcmclip.Rows(k)("qtedf")))
                 ' The text box is the running total. Each step parses it, adds the line, and
                 ' rounds back to three decimals.
                 thtva.Text = Format(thtva.Text + prf, "0.000")
@@ -256,9 +256,9 @@ Public Class frmlistcmdcc
             ' The loop body runs before its first test. This is only safe because the check above
             ' stops on an empty cart.
             Do
-                ' Lines with quantity 0 are skipped and take no ind number, so the inserted lines
-                ' are numbered 1, 2, 3 with no gaps.
-                If CDbl(tblcmdeclipp.Rows(i)("qtedf")) <> 0 Then
+                ' Lines with quantity 0 or none are skipped and take no ind number, so the inserted
+                ' lines are numbered 1, 2, 3 with no gaps.
+                If CDbl(If(IsDBNull(tblcmdeclipp.Rows(i)("qtedf")), 0, tblcmdeclipp.Rows(i)("qtedf"))) <> 0 Then
                     ind = ind + 1
                     artdf.Text = tblcmdeclipp.Rows(i)("artdf")
                     remf = CStr(0)
@@ -451,7 +451,7 @@ Public Class frmlistcmdcc
                         thtva1 = tbldcmdcc.Rows(k)("remdf")
                     End If
                     tqta = tqta - tqta * thtva1 / 100
-                    tqta = tqta * CDbl(tbldcmdcc.Rows(k)("qtedf"))
+                    tqta = tqta * CDbl(If(IsDBNull(tbldcmdcc.Rows(k)("qtedf")), 0, tbldcmdcc.Rows(k)("qtedf")))
                     thtva.Text = Format(thtva.Text + tqta, "0.000")
                     thtva1 = tqta * CDbl(tbldcmdcc.Rows(k)("tvadf")) / 100
                     tttc1 = Format(tttc1 + thtva1, "0.000")

@@ -88,7 +88,7 @@ INSERT INTO dbo.anciensld (client, indic, dat, lib, mnt) VALUES ('C001', 1, '202
 INSERT INTO dbo.client (codecli, libcli, adrcli, remcli, tvacli) VALUES ('C009', 'Garage Essai Neuf', '9 rue du Test, Villeneuve', 2.000, '0000009A/M/000'), ('C010', 'Garage Essai Dix', '10 rue du Test, Villeneuve', 1.000, '0000010A/M/000'), ('C011', 'Garage Essai Onze', NULL, 1.000, '0000011A/M/000');
 INSERT INTO dbo.fremise (clirem, famrem, remise) VALUES ('C009', 'FRE', 4.000), ('C010', 'FRE', 3.000), ('C011', 'FIL', 3.000);
 INSERT INTO dbo.fremiseart (clirem, artrem, remise) VALUES ('C009', 'PF100', 1.000), ('C010', 'DF300', 2.000);
--- Baskets of C050 (edited and emptied by the basket test) and C051 (confirmed by the confirmation test).
+-- Baskets of C050 (edited and emptied by the basket test) and C051 (confirmed by the confirmation test; its AM700 line has no quantity).
 INSERT INTO dbo.client (codecli, libcli, adm, pswd, psswdc, telcli, adrcli, prscli, remcli, tvacli) VALUES
  ('C050', 'Garage du Panier', NULL, NULL, NULL, '71 000 050', '50 rue du Test, Villeneuve', 'Paul Panier', 0.000, '0000050A/M/000'),
  ('C051', 'Carrosserie Confirme', NULL, NULL, NULL, '71 000 051', '51 rue du Test, Villeneuve', 'Luc Confirme', 1.000, '0000051A/M/000');
@@ -101,8 +101,9 @@ INSERT INTO dbo.dcmdeclipp (ser, numdf, inddf, magdf, artdf, libdf, clidf, datdf
  ('A', 50, 1, '001', 'DF300', 'Disque de frein ventilé', 'C050', '2026-06-10', 'PCE', 'UV', '60', 'CP', 0, 19, 2, 0, 50.000, 59.500, 30.000, 5.000, 5, 95.000, 59.500, 50.000, 1, 1, 1),
  ('A', 50, 2, '001', 'AM700', 'Ampoule H7 12V', 'C050', '2026-06-10', 'PCE', 'UV', '60', 'CP', 0, 19, 10, 0, 5.000, 5.950, 2.000, 0.050, 0, 50.000, 5.950, 5.000, 1, 1, 1),
  ('A', 51, 1, '001', 'PF100', 'Plaquettes de frein avant', 'C051', '2026-06-11', 'PCE', 'UV', '60', 'CP', 0, 19, 12, 0, 100.000, 119.000, 60.000, 1.200, 7, 1116.000, 119.000, 100.000, 1, 1, 1),
- ('A', 51, 2, '001', 'FA510', 'Filtre à air', 'C051', '2026-06-11', 'PCE', 'UV', '60', 'CP', 0, 7, 4, 0, 5.000, 5.350, 3.000, 0.200, 1, 19.800, 5.350, 5.000, 1, 1, 1);
--- New-arrival (utlc 61) data of the new-arrival tests: C060's basket is edited, C061's confirmed, C062 (no address) fills a new one.
+ ('A', 51, 2, '001', 'FA510', 'Filtre à air', 'C051', '2026-06-11', 'PCE', 'UV', '60', 'CP', 0, 7, 4, 0, 5.000, 5.350, 3.000, 0.200, 1, 19.800, 5.350, 5.000, 1, 1, 1),
+ ('A', 51, 3, '001', 'AM700', 'Ampoule H7 12V', 'C051', '2026-06-11', 'PCE', 'UV', '60', 'CP', 0, 19, NULL, 0, 5.000, 5.950, 2.000, 0.050, 0, 0, 5.950, 5.000, 1, 1, 1);
+-- New-arrival (utlc 61) data of the new-arrival tests: C060's basket is edited, C061's confirmed (its FG520 line has no quantity), C062 (no address) fills a new one.
 INSERT INTO dbo.client (codecli, libcli, adm, pswd, psswdc, telcli, adrcli, prscli, remcli, tvacli) VALUES
  ('C060', 'Garage Arrivage', NULL, NULL, NULL, '71 000 060', '60 rue du Test, Villeneuve', 'Paul Arrivage', 0.000, '0000060A/M/000'),
  ('C061', 'Auto Nouveautés', NULL, NULL, NULL, '71 000 061', '61 rue du Test, Villeneuve', 'Luc Nouveau', 1.000, '0000061A/M/000'),
@@ -116,7 +117,8 @@ INSERT INTO dbo.dcmdeclipp (ser, numdf, inddf, magdf, artdf, libdf, clidf, datdf
  ('A', 60, 1, '001', 'AM700', 'Ampoule H7 12V', 'C060', '2026-06-12', 'PCE', 'UV', '61', 'CP', 0, 19, 10, 0, 5.000, 5.950, 2.000, 0.050, 0, 50.000, 5.950, 5.000, 1, 1, 1, 'DOS-2026-01'),
  ('A', 60, 2, '001', 'FG520', 'Filtre à gasoil', 'C060', '2026-06-12', 'PCE', 'UV', '61', 'CP', 0, 19, 2, 0, 20.000, 23.800, 12.000, 0.400, 3, 38.800, 23.800, 20.000, 1, 1, 1, 'DOS-2026-02'),
  ('A', 61, 1, '001', 'AM700', 'Ampoule H7 12V', 'C061', '2026-06-13', 'PCE', 'UV', '61', 'CP', 0, 19, 60, 0, 4.000, 4.760, 2.000, 0.050, 3, 232.800, 5.950, 5.000, 1, 1, 1, 'DOS-2026-01'),
- ('A', 61, 2, '001', 'PH710', 'Phare avant gauche', 'C061', '2026-06-13', 'PCE', 'UV', '61', 'CP', 0, 19, 1, 0, 200.000, 238.000, 120.000, 2.500, 3, 194.000, 238.000, 200.000, 1, 1, 1, 'DOS-2026-01');
+ ('A', 61, 2, '001', 'PH710', 'Phare avant gauche', 'C061', '2026-06-13', 'PCE', 'UV', '61', 'CP', 0, 19, 1, 0, 200.000, 238.000, 120.000, 2.500, 3, 194.000, 238.000, 200.000, 1, 1, 1, 'DOS-2026-01'),
+ ('A', 61, 3, '001', 'FG520', 'Filtre à gasoil', 'C061', '2026-06-13', 'PCE', 'UV', '61', 'CP', 0, 19, NULL, 0, 20.000, 23.800, 12.000, 0.400, 0, 0, 23.800, 20.000, 1, 1, 1, 'DOS-2026-02');
 -- Second-password test's own customer (psswdc NULL: set, checked and changed by the test).
 INSERT INTO dbo.client (codecli, libcli, adrcli, remcli, tvacli) VALUES ('C070', 'Garage Mot De Passe', '70 rue du Test, Villeneuve', 0.000, '0000070A/M/000');
 USE gestcomimag;
