@@ -16,7 +16,7 @@ Partial Public Class listartdev
             lb2.Text = ""
             lb3.Text = ""
             ' Example: "vis inox 6" gives lb1 "vis", lb2 "inox" and lb3 "6". "vis  6", with two
-            ' spaces, leaves lb2 empty and puts "6" in lb3.
+            ' spaces, leaves lb2 empty and puts "6" in lb3, which then moves up to lb2.
             lng = Microsoft.VisualBasic.Len(tr)
             ' The first character always goes to lb1, even if it is a space, so the scan starts at
             ' position 2.
@@ -51,6 +51,7 @@ Partial Public Class listartdev
                 lb3.Text = lb3.Text & Microsoft.VisualBasic.Mid(tr, i, 1)
                 i = i + 1
             Loop While i <= lng
+            If lb2.Text = "" Then lb2.Text = lb3.Text : lb3.Text = ""
 
             ' The last argument is False, so the later ShowForm calls do not throw while this wait
             ' form is still open.
@@ -66,8 +67,7 @@ Partial Public Class listartdev
             Dim cmdo As SqlCommand
             Dim dro As SqlDataReader
             Dim ch As String
-            ' Picks the three-, two- or one-word query. A non-empty lb3 takes the three-word query
-            ' even when lb2 is empty.
+            ' Picks the three-, two- or one-word query.
             If lb3.Text <> "" Then
                 ' The words are wrapped in % for substring matching. Any % or _ the user types
                 ' also acts as a LIKE wildcard.

@@ -54,9 +54,10 @@ Public Class CatalogueTests
     <InlineData("txtr", "de frein avant", "PF100", "True")>
     <InlineData("txtr", "W712", "FH500", "True")>
     <InlineData("ref", "FRN", "PF100,DF300,AM700", "True,True,True")>
+    <InlineData("txtrr", "pf  frein", "PF100,PF200", "True,False")>
     Public Sub SearchesListTheMatchingArticles(box As String, text As String, codes As String, flags As String)
         Dim f = Open("C009")
-        Dim t = If(box = "ref", f.ref, f.txtr)
+        Dim t = f.Controls.Find(box, True)(0)
         t.Text = text
         Fire(t, "OnKeyUp", New KeyEventArgs(Keys.Enter))
         Assert.Equal(codes, Col(f.gvFournisseur, "Code"))
